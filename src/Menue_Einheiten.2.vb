@@ -1,0 +1,4 @@
+Partial Public Class Menue_Einheiten
+    Inherits System.Windows.Forms.Form
+
+End Class

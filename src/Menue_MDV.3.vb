@@ -1,0 +1,4 @@
+Partial Public Class Menue_MDV
+    Inherits System.Windows.Forms.Form
+
+End Class
