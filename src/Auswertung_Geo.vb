@@ -341,23 +341,23 @@ Public Class Auswertung_Geo
                 Select Case Monat_Zahl
                     Case 0
                         lb_Note.Text = Text_Auswertung(1) & vbCr & "(" & Wertungsgrenze & " Aufgaben)!"
-                        Pfadname = "\sound\Mehr_bearbeiten.wav"
+                        Pfadname = "/Sound/Mehr_bearbeiten.wav"
                         Soundzeit = 3000
                     Case 1
                         lb_Note.Text = Text_Auswertung(2)
-                        Pfadname = "\sound\Note_testen.wav"
+                        Pfadname = "/Sound/Note_testen.wav"
                         Soundzeit = 1600
                     Case 2
                         lb_Note.Text = Text_Auswertung(3)
-                        Pfadname = "\sound\Beim_naechsten_Mal_alles.wav"
+                        Pfadname = "/Sound/Beim_naechsten_Mal_alles.wav"
                         Soundzeit = 2200
                     Case 3
                         lb_Note.Text = Text_Auswertung(4)
-                        Pfadname = "\sound\fleissig_ueben.wav"
+                        Pfadname = "/Sound/fleissig_ueben.wav"
                         Soundzeit = 1400
                     Case 4, 5
                         lb_Note.Text = Text_Auswertung(5)
-                        Pfadname = "\sound\Viel_ueben.wav"
+                        Pfadname = "/Sound/Viel_ueben.wav"
                         Soundzeit = 1800
                     Case Else
                 End Select
@@ -413,7 +413,7 @@ Public Class Auswertung_Geo
             Anrede = "liebe "
         End If
         If Musik Then
-            Pfadname = "\sound\Tusch.wav"
+            Pfadname = "/Sound/Tusch.wav"
             My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background)
         End If
         lb_Note.Text = "Gratuliere, " & Anrede & Spielerliste(S_Zaehler, 0) & "," & vbCr & "eine Spitzenleistung!!!"
@@ -1025,7 +1025,7 @@ Public Class Auswertung_Geo
     ''' </summary>
     Sub Texte_laden()
         For i As Short = 1 To 5
-            Text_Auswertung(i) = IO.File.ReadAllText(Pfad & "\Texte\Auswertung_" & i & ".txt")
+            Text_Auswertung(i) = IO.File.ReadAllText(Pfad & "/Texte/Auswertung_" & i & ".txt")
         Next i
     End Sub
     ''' <summary>
@@ -1033,7 +1033,7 @@ Public Class Auswertung_Geo
     ''' </summary>
     Sub Bilder_laden()
         For i As Short = 1 To 8
-            Bilder(i) = Image.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg")
+            Bilder(i) = Image.FromFile(Pfad & "/Bilder/sprechen_" & i & ".jpg")
         Next
     End Sub
 

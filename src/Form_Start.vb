@@ -32,12 +32,12 @@ Public Class Form_Start
         ' missing file throws here and stops the form from loading.
         Pfad = CurDir()
 
-        Startbilder(0) = Image.FromFile(Pfad & "\Sound\Tafel.jpg")
+        Startbilder(0) = Image.FromFile(Pfad & "/Sound/Tafel.jpg")
         For I = 1 To 5
-            Startbilder(I) = Image.FromFile(Pfad & "\Sound\Problem_" & I & ".jpg")
+            Startbilder(I) = Image.FromFile(Pfad & "/Sound/Problem_" & I & ".jpg")
         Next I
-        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "\Texte\PPK_Info_1.txt")
-        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "\Texte\PPK_Info_2.txt")
+        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "/Texte/PPK_Info_1.txt")
+        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "/Texte/PPK_Info_2.txt")
         Mitspieler_laden()
         Bilder_laden()
         Bildzaehler = 1
@@ -100,7 +100,7 @@ Public Class Form_Start
         pb_Start.Image = Startbilder(Bildzaehler)
         ' The wiping sound plays only for frames 3, 4 and 5.
         If Bildzaehler > 2 Then
-            My.Computer.Audio.Play(Pfad & "\Sound\Wischen.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play(Pfad & "/Sound/Wischen.wav", AudioPlayMode.Background)
         End If
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler = 6 Then
@@ -130,28 +130,28 @@ Public Class Form_Start
     Public Sub Mitspieler_laden()
         Dim A As Short
         For A = 1 To 3
-            Mitspieler(A, 0) = Bitmap.FromFile(Pfad & "\Bilder\m_" & A & ".jpg")       'Junge
-            Mitspieler(A, 1) = Bitmap.FromFile(Pfad & "\Bilder\w_" & A & ".jpg")       'Mädchen
-            Mitspieler(A, 2) = Bitmap.FromFile(Pfad & "\Bilder\_m_" & A & ".jpg")      'Sprechblase Junge
-            Mitspieler(A, 3) = Bitmap.FromFile(Pfad & "\Bilder\_w_" & A & ".jpg")      'Sprechblase Mädchen
+            Mitspieler(A, 0) = Bitmap.FromFile(Pfad & "/Bilder/m_" & A & ".jpg")       'Junge
+            Mitspieler(A, 1) = Bitmap.FromFile(Pfad & "/Bilder/w_" & A & ".jpg")       'Mädchen
+            Mitspieler(A, 2) = Bitmap.FromFile(Pfad & "/Bilder/_m_" & A & ".jpg")      'Sprechblase Junge
+            Mitspieler(A, 3) = Bitmap.FromFile(Pfad & "/Bilder/_w_" & A & ".jpg")      'Sprechblase Mädchen
         Next A
     End Sub
     Public Sub Bilder_laden()
         Dim X As Short
         For X = 1 To 8
-            Bilder(X) = Bitmap.FromFile(Pfad & "\Bilder\sprechen_" & X & ".jpg")
+            Bilder(X) = Bitmap.FromFile(Pfad & "/Bilder/sprechen_" & X & ".jpg")
         Next X
-        Bilder(9) = Bitmap.FromFile(Pfad & "\Bilder\Hinweis.jpg")
-        Bilder(10) = Bitmap.FromFile(Pfad & "\Bilder\Richtig.jpg")
-        Bilder(11) = Bitmap.FromFile(Pfad & "\Bilder\Falsch.jpg")
+        Bilder(9) = Bitmap.FromFile(Pfad & "/Bilder/Hinweis.jpg")
+        Bilder(10) = Bitmap.FromFile(Pfad & "/Bilder/Richtig.jpg")
+        Bilder(11) = Bitmap.FromFile(Pfad & "/Bilder/Falsch.jpg")
         'Titelbilder für die Anfangsanimation:
         For X = 1 To 10
-            Titelbilder(X) = Bitmap.FromFile(Pfad & "\Bilder\Titel" & X & ".jpg")
+            Titelbilder(X) = Bitmap.FromFile(Pfad & "/Bilder/Titel" & X & ".jpg")
         Next X
         For X = 1 To 8
             ' These are the same files as Bilder(1) to Bilder(8), loaded again as separate
             ' bitmaps.
-            Sprechbilder(X) = Bitmap.FromFile(Pfad & "\Bilder\sprechen_" & X & ".jpg")
+            Sprechbilder(X) = Bitmap.FromFile(Pfad & "/Bilder/sprechen_" & X & ".jpg")
         Next X
     End Sub
     ''' <summary>

@@ -15,7 +15,7 @@ Public Class Hilfe_Einheiten
 
     Private Sub Hilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Read at every Load, so Menue_Einheiten must set these first. Pfad has no trailing
-        ' backslash, e.g. "D:\Mathe" gives "D:\Mathe\Bilder\Hilfe_Laenge.jpg".
+        ' backslash, e.g. "D:\Mathe" gives "D:\Mathe/Bilder/Hilfe_Laenge.jpg".
         Pfad = Menue_Einheiten.Pfad
         Kennzahl = Menue_Einheiten.Kennzahl
         Musik = Menue_Einheiten.Musik
@@ -28,19 +28,19 @@ Public Class Hilfe_Einheiten
                 Me.Text = "Umrechnung von Einheiten/Längeneinheiten/Hilfe"
                 ' Image.FromFile throws if the file is missing and keeps the file locked while the
                 ' image is in use.
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Laenge.jpg") 'Lege die Bilddatei fest
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Laenge.jpg") 'Lege die Bilddatei fest
             Case "Flächeneinheiten"
                 Me.Text = "Umrechnung von Einheiten/Flächeneinheiten/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Flaeche.jpg") 'Lege die Bilddatei fest
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Flaeche.jpg") 'Lege die Bilddatei fest
             Case "Volumeneinheiten"
                 Me.Text = "Umrechnung von Einheiten/Volumeneinheiten/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Raum.jpg") 'Lege die Bilddatei fest
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Raum.jpg") 'Lege die Bilddatei fest
             Case "Gewichtseinheiten"
                 Me.Text = "Umrechnung von Einheiten/Gewichtseinheiten/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Masse.jpg") 'Lege die Bilddatei fest
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Masse.jpg") 'Lege die Bilddatei fest
             Case "Zeiteinheiten"
                 Me.Text = "Umrechnung von Einheiten/Zeiteinheiten/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_zur_Zeit.jpg") 'Lege die Bilddatei fest
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_zur_Zeit.jpg") 'Lege die Bilddatei fest
         End Select
         pb_hilfe.Image = Bild
         ' The box is hidden in the designer and shown only once an image is set.

@@ -5,7 +5,7 @@ Public Class Hilfe_MDV
 
         Pfad = Menue_MDV.Pfad
         Me.Text = "Masse, Dichte und Volumen/Hilfe"
-        pb_hilfe.Image = Image.FromFile(Pfad & "\Bilder\Hilfe_Dichte.jpg") 'Lege die Bilddatei fest
+        pb_hilfe.Image = Image.FromFile(Pfad & "/Bilder/Hilfe_Dichte.jpg") 'Lege die Bilddatei fest
         pb_hilfe.Visible = True
         ' The button starts disabled and is enabled only after the image loaded.
         bn_zurueck.Enabled = True

@@ -43,7 +43,7 @@ Public Class Hilfe_PK
             Case "Rechteck"
                 Me.Text = "Berechnungen an der Rechteckspyramide/Hilfe"
 
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Pyramide.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Pyramide.jpg")
 
                 bn_H_weiter2.Text = "Berechnung von 's' und 'ha'"
 
@@ -54,7 +54,7 @@ Public Class Hilfe_PK
             Case "Kreis"
                 Me.Text = "Berechnungen am Kegel/Hilfe"
 
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel.jpg")
 
                 bn_H_weiter2.Text = "Berechnung der Mantellinie s"
 
@@ -80,7 +80,7 @@ Public Class Hilfe_PK
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Bildzaehler = Bildzaehler + 1
-        Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_PyramideN" & Bildzaehler & ".jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_PyramideN" & Bildzaehler & ".jpg")
         pb_hilfe.Image = Bild
         ' After frame 5 the animation stops and bn_H_weiter6 offers the finished net, frame N6.
         If Bildzaehler = 5 Then
@@ -92,7 +92,7 @@ Public Class Hilfe_PK
 
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Bildzaehler = Bildzaehler + 1
-        Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel_N" & Bildzaehler & ".jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel_N" & Bildzaehler & ".jpg")
         pb_hilfe.Image = Bild
         ' From frame 7 on each frame stays 800 ms instead of 300 ms, which slows the second half
         ' of the cone net.
@@ -120,10 +120,10 @@ Public Class Hilfe_PK
 
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Pyramide_V.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Pyramide_V.jpg")
 
             Case "Kreis"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel_V.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel_V.jpg")
 
         End Select
 
@@ -138,11 +138,11 @@ Public Class Hilfe_PK
 
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Pyramide_L.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Pyramide_L.jpg")
                 bn_H_Weiter3.Visible = True
 
             Case "Kreis"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel_L.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel_L.jpg")
                 bn_H_Weiter4.Visible = True
 
         End Select
@@ -155,11 +155,11 @@ Public Class Hilfe_PK
 
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Pyramide_L1.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Pyramide_L1.jpg")
                 bn_H_weiter5.Visible = True
 
             Case "Kreis"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel_N.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel_N.jpg")
                 bn_H_Weiter4.Visible = True
 
         End Select
@@ -171,7 +171,7 @@ Public Class Hilfe_PK
 
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_PyramideN.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_PyramideN.jpg")
                 bn_H_weiter5.Visible = True
                 pb_hilfe.Image = Bild
 
@@ -191,7 +191,7 @@ Public Class Hilfe_PK
                 Timer2.Enabled = True
 
             Case "Kreis"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel_N15.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel_N15.jpg")
                 pb_hilfe.Image = Bild
                 bn_H_weiter0.Visible = True
 
@@ -201,7 +201,7 @@ Public Class Hilfe_PK
 
     Private Sub bn_H_weiter6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_H_weiter6.Click
         bn_H_weiter6.Visible = False
-        Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_PyramideN6.jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_PyramideN6.jpg")
         pb_hilfe.Image = Bild
         bn_H_weiter0.Visible = True
     End Sub
@@ -213,10 +213,10 @@ Public Class Hilfe_PK
         bn_H_weiter0.Visible = False
 
         If Kennzahl = "Rechteck" Then
-            Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Pyramide.jpg")
+            Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Pyramide.jpg")
 
         Else
-            Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kegel.jpg")
+            Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kegel.jpg")
         End If
 
         pb_hilfe.Image = Bild

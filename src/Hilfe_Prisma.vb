@@ -34,15 +34,15 @@ Public Class Hilfe_Prisma
             Case "Rechteck"
                 Me.Text = "Berechnungen am Rechtecksprisma/Hilfe"
                 ' Image.FromFile throws if the file under Pfad\Bilder is missing.
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_R_Prisma.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_R_Prisma.jpg")
                 bn_H_Weiter.Text = "Netz des Rechtecksprismas"
             Case "Dreieck"
                 Me.Text = "Berechnungen am Dreiecksprisma/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_D_Prisma.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_D_Prisma.jpg")
                 bn_H_Weiter.Text = "Netz des Dreiecksprismas"
             Case "Kreis"
                 Me.Text = "Berechnungen am Zylinder/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Zylinder.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Zylinder.jpg")
                 bn_H_Weiter.Text = "Netz des Zylinders"
         End Select
         Bildzaehler = 0
@@ -58,7 +58,7 @@ Public Class Hilfe_Prisma
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Bildzaehler = Bildzaehler + 1
-        Bild = Image.FromFile(Pfad & "\Bilder\Prisma_" & Bildzaehler & ".jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Prisma_" & Bildzaehler & ".jpg")
         pb_hilfe.Image = Bild
 
         ' Only exact equality stops the timer, so the counter must start below 6.
@@ -73,7 +73,7 @@ Public Class Hilfe_Prisma
     ''' </summary>
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Bildzaehler = Bildzaehler + 1
-        Bild = Image.FromFile(Pfad & "\Bilder\Prisma_D_" & Bildzaehler & ".jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Prisma_D_" & Bildzaehler & ".jpg")
         pb_hilfe.Image = Bild
 
         If Bildzaehler = 7 Then
@@ -87,7 +87,7 @@ Public Class Hilfe_Prisma
     ''' </summary>
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Bildzaehler = Bildzaehler + 1
-        Bild = Image.FromFile(Pfad & "\Bilder\Zylinder_" & Bildzaehler & ".jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Zylinder_" & Bildzaehler & ".jpg")
         pb_hilfe.Image = Bild
 
         If Bildzaehler = 7 Then
@@ -119,11 +119,11 @@ Public Class Hilfe_Prisma
 
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Prisma_7.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Prisma_7.jpg")
             Case "Dreieck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Prisma_D_8.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Prisma_D_8.jpg")
             Case "Kreis"
-                Bild = Image.FromFile(Pfad & "\Bilder\Zylinder_8.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Zylinder_8.jpg")
         End Select
         pb_hilfe.Image = Bild
         bn_H_Weiter0.Visible = True
@@ -133,12 +133,12 @@ Public Class Hilfe_Prisma
         bn_H_Weiter0.Visible = False
         Select Case Kennzahl
             Case "Rechteck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_R_Prisma.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_R_Prisma.jpg")
             Case "Dreieck"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_D_Prisma.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_D_Prisma.jpg")
             ' Any Kennzahl other than the two prisms gets the cylinder picture here.
             Case Else
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Zylinder.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Zylinder.jpg")
         End Select
         pb_hilfe.Image = Bild
         bn_H_Weiter.Visible = True

@@ -31,73 +31,73 @@ Public Class Lernspielhilfe
         Select Case Hilfekennung
             Case 0
                 cb_Inhalt.Text = "Prisma_Pyramide_Kegel_Start"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Start.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Start.jpg")
             Case 1
                 cb_Inhalt.Text = "Startfenster"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Startfenster.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Startfenster.jpg")
             Case 10
                 cb_Inhalt.Text = "Anzahl der Lernwilligen"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Anzahl der Lernwilligen.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Anzahl der Lernwilligen.jpg")
             Case 11
                 cb_Inhalt.Text = "Lernspiel starten-Einheiten"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Lernspiel starten-Einheiten.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Lernspiel starten-Einheiten.jpg")
             Case 12
                 cb_Inhalt.Text = "Lernspiel starten-Prisma"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Lernspiel starten-Prisma.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Lernspiel starten-Prisma.jpg")
             Case 13
                 cb_Inhalt.Text = "Lernspiel starten-Pyramide und Kegel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Lernspiel starten-Pyramide und Kegel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Lernspiel starten-Pyramide und Kegel.jpg")
             Case 14
                 cb_Inhalt.Text = "Arbeitsblatt drucken"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken.jpg")
             Case 15
                 cb_Inhalt.Text = "Lernspiel starten-MVD"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Lernspiel starten-MVD.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Lernspiel starten-MVD.jpg")
             Case 2
                 cb_Inhalt.Text = "Übungen-Ergebniseingabe_Einheiten"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-Ergebniseingabe_Einheiten.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-Ergebniseingabe_Einheiten.jpg")
             Case 20
                 cb_Inhalt.Text = "Arbeitsblatt drucken-Übung"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken-Übung.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken-Übung.jpg")
             Case 21
                 cb_Inhalt.Text = "Übungen-beendet"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-beendet.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-beendet.jpg")
             Case 22
                 cb_Inhalt.Text = "Übungen-Ergebniseingabe_Prisma"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-Ergebniseingabe_Prisma.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-Ergebniseingabe_Prisma.jpg")
             Case 23
                 cb_Inhalt.Text = "Übungen-Ergebniseingabe_PK"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-Ergebniseingabe_PK.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-Ergebniseingabe_PK.jpg")
             Case 24
                 cb_Inhalt.Text = "Übungen_Volumen-Dichte-Masse"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen_Volumen-Dichte-Masse.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen_Volumen-Dichte-Masse.jpg")
             Case 3
                 cb_Inhalt.Text = "Auswertungsfenster"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertungsfenster.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertungsfenster.jpg")
             Case 30
                 cb_Inhalt.Text = "Arbeitsblatt drucken-Titel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken-Titel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken-Titel.jpg")
             Case 31
                 cb_Inhalt.Text = "Arbeitsblatt drucken_Auswertung"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken_Auswertung.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken_Auswertung.jpg")
             Case 32
                 cb_Inhalt.Text = "Auswertung-Test"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertung-Test.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertung-Test.jpg")
             Case 33
                 cb_Inhalt.Text = "Auswertung-Übung"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertung-Übung.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertung-Übung.jpg")
             Case 4
                 cb_Inhalt.Text = "Würfelspiel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Würfelspiel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Würfelspiel.jpg")
             Case 51
                 cb_Inhalt.Text = "Grundeinstellungen-Einheiten"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Grundeinstellungen-Einheiten.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Grundeinstellungen-Einheiten.jpg")
             Case 52
                 cb_Inhalt.Text = "Grundeinstellungen-Prisma"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Grundeinstellungen-Prisma.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Grundeinstellungen-Prisma.jpg")
             Case 53
                 cb_Inhalt.Text = "Grundeinstellungen-Pyramide und Kegel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Grundeinstellungen-Pyramide und Kegel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Grundeinstellungen-Pyramide und Kegel.jpg")
         End Select
 
         ' A text not in the list, such as "Startfenster", makes this 0, so stepping and the print
@@ -117,7 +117,7 @@ Public Class Lernspielhilfe
     Public Sub Hilfe_aufrufen()
         cb_Inhalt.Text = Inhalt(Hilfenummer)
         cb_Inhalt.SelectAll()
-        pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\" & Inhalt(Hilfenummer) & ".jpg")
+        pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/" & Inhalt(Hilfenummer) & ".jpg")
     End Sub
 
 

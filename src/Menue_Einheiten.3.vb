@@ -10,7 +10,7 @@ Partial Public Class Menue_Einheiten
         Pfad = Form_Start.Pfad
 
 
-        pb_Einheiten.BackgroundImage = Image.FromFile(Pfad & "\Bilder\KTH_Titel_1.jpg")
+        pb_Einheiten.BackgroundImage = Image.FromFile(Pfad & "/Bilder/KTH_Titel_1.jpg")
 
         Sound_und_Laenge_definieren()
 
@@ -70,7 +70,7 @@ Partial Public Class Menue_Einheiten
         ' them.
         If Arbeitsblatt_drucken = False Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = True
             TestenToolStripMenuItem.Enabled = True
@@ -633,18 +633,18 @@ Partial Public Class Menue_Einheiten
     ''' </summary>
     Sub Sound_und_Laenge_definieren()
 
-        Sound_und_Laenge(1, 0) = "\sound\Richtig1.wav"
-        Sound_und_Laenge(2, 0) = "\sound\Richtig2.wav"
+        Sound_und_Laenge(1, 0) = "/Sound/Richtig1.wav"
+        Sound_und_Laenge(2, 0) = "/Sound/Richtig2.wav"
 
-        Sound_und_Laenge(3, 0) = "\sound\Richtig3.wav"
-        Sound_und_Laenge(4, 0) = "\sound\Richtig4.wav"
-        Sound_und_Laenge(5, 0) = "\sound\Richtig5.wav"
-        Sound_und_Laenge(6, 0) = "\sound\Richtig6.wav"
+        Sound_und_Laenge(3, 0) = "/Sound/Richtig3.wav"
+        Sound_und_Laenge(4, 0) = "/Sound/Richtig4.wav"
+        Sound_und_Laenge(5, 0) = "/Sound/Richtig5.wav"
+        Sound_und_Laenge(6, 0) = "/Sound/Richtig6.wav"
 
-        Sound_und_Laenge(7, 0) = "\sound\Richtig7.wav"
-        Sound_und_Laenge(8, 0) = "\sound\Richtig8.wav"
-        Sound_und_Laenge(9, 0) = "\sound\Richtig9.wav"
-        Sound_und_Laenge(10, 0) = "\sound\Richtig10.wav"
+        Sound_und_Laenge(7, 0) = "/Sound/Richtig7.wav"
+        Sound_und_Laenge(8, 0) = "/Sound/Richtig8.wav"
+        Sound_und_Laenge(9, 0) = "/Sound/Richtig9.wav"
+        Sound_und_Laenge(10, 0) = "/Sound/Richtig10.wav"
 
     End Sub
 
@@ -662,7 +662,7 @@ Partial Public Class Menue_Einheiten
         Startzeit = 0
 
 
-        Soundzeiten = File.ReadAllText(Pfad & "\Sound\Soundzeiten.txt")
+        Soundzeiten = File.ReadAllText(Pfad & "/Sound/Soundzeiten.txt")
 
         For Zaehlen = 1 To 10
 
@@ -672,8 +672,8 @@ Partial Public Class Menue_Einheiten
         Next
 
 
-        lb_Info1.Text = File.ReadAllText(Pfad & "\Texte\Einheiten_Info_1.txt")
-        lb_Info2.Text = File.ReadAllText(Pfad & "\Texte\Einheiten_Info_2.txt")
+        lb_Info1.Text = File.ReadAllText(Pfad & "/Texte/Einheiten_Info_1.txt")
+        lb_Info2.Text = File.ReadAllText(Pfad & "/Texte/Einheiten_Info_2.txt")
 
 
     End Sub
@@ -712,7 +712,7 @@ Partial Public Class Menue_Einheiten
                 gb_Brettspiel.Enabled = False
                 Brettspiel = False
                 rb_Brettspiel_nein.Checked = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
 
             Else
 
@@ -736,7 +736,7 @@ Partial Public Class Menue_Einheiten
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Dim bild As Image
-        bild = Image.FromFile(Pfad & "\Bilder\KTH_Titel_Maß_" & Bildzaehler & ".jpg")
+        bild = Image.FromFile(Pfad & "/Bilder/KTH_Titel_Maß_" & Bildzaehler & ".jpg")
         pb_Einheiten.BackgroundImage = bild
         Bildzaehler = Bildzaehler + 1
 
@@ -804,7 +804,7 @@ Partial Public Class Menue_Einheiten
 
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
 
 
             End If

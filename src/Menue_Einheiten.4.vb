@@ -16,7 +16,7 @@ Partial Public Class Menue_Einheiten
             ' limit and worksheet printing, and disables both menu entries.
             If rb_Brettspiel_ja.Checked Then
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 TestenToolStripMenuItem.Enabled = False
                 AufgabenDruckenToolStripMenuItem1.Enabled = False
@@ -28,7 +28,7 @@ Partial Public Class Menue_Einheiten
                 TestenToolStripMenuItem.Enabled = True
                 AufgabenDruckenToolStripMenuItem1.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             End If
         Else
             TestenToolStripMenuItem.Enabled = True
@@ -37,7 +37,7 @@ Partial Public Class Menue_Einheiten
             ' Keeps the disabled group showing the state actually in use.
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         End If
 
         If rb_zufall_ja.Checked Then
@@ -120,7 +120,7 @@ Partial Public Class Menue_Einheiten
         ' A single player cannot play the board game, so it is switched off here as well.
         If AZ_Spieler = 1 Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = False
         End If
@@ -178,8 +178,8 @@ Partial Public Class Menue_Einheiten
                             Bild = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & Bild & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\_" & Bild & ".jpg")
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & Bild & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & Bild & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
                         Bild = Spielerliste(2, 0)
@@ -190,8 +190,8 @@ Partial Public Class Menue_Einheiten
                             Bild = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & Bild & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\_" & Bild & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & Bild & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & Bild & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
                         Bild = Spielerliste(3, 0)
@@ -202,8 +202,8 @@ Partial Public Class Menue_Einheiten
                             Bild = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & Bild & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\_" & Bild & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & Bild & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & Bild & ".jpg")
             End Select
         Next s
     End Sub
@@ -610,13 +610,13 @@ Partial Public Class Menue_Einheiten
             ' otherwise undo this toggle.
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             If AZ_Spieler > 1 Then
                 gb_Brettspiel.Enabled = True
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 Zeitgrenze = False
                 TestenToolStripMenuItem.Enabled = False
@@ -630,7 +630,7 @@ Partial Public Class Menue_Einheiten
                 gb_Brettspiel.Enabled = False
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If

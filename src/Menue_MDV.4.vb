@@ -6,7 +6,7 @@ Partial Public Class Menue_MDV
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' All file paths below build on Pfad, so it has to be taken before anything is loaded.
         Pfad = Form_Start.Pfad
-        pb_Pythagoras.BackgroundImage = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\KTH_Titel_1.jpg")
+        pb_Pythagoras.BackgroundImage = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/KTH_Titel_1.jpg")
         Call Soundzeiten_laden()
         Call Aufforderungen_laden()
         Call Bilder_laden()
@@ -49,7 +49,7 @@ Partial Public Class Menue_MDV
         ' here would undo the locks set in AufgabenDruckenToolStripMenuItem1_Click.
         If Not Arbeitsblatt_drucken Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = True
             TestenToolStripMenuItem.Enabled = True
@@ -210,7 +210,7 @@ Partial Public Class Menue_MDV
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             LW = 14
         End If
     End Sub
@@ -475,16 +475,16 @@ Partial Public Class Menue_MDV
 
 
     Sub Sound_und_Laenge_definieren()
-        Sound_und_Laenge(1, 0) = "\sound\Richtig1.wav"
-        Sound_und_Laenge(2, 0) = "\sound\Richtig2.wav"
-        Sound_und_Laenge(3, 0) = "\sound\Richtig3.wav"
-        Sound_und_Laenge(4, 0) = "\sound\Richtig4.wav"
-        Sound_und_Laenge(5, 0) = "\sound\Richtig5.wav"
-        Sound_und_Laenge(6, 0) = "\sound\Richtig6.wav"
-        Sound_und_Laenge(7, 0) = "\sound\Richtig7.wav"
-        Sound_und_Laenge(8, 0) = "\sound\Richtig8.wav"
-        Sound_und_Laenge(9, 0) = "\sound\Richtig9.wav"
-        Sound_und_Laenge(10, 0) = "\sound\Richtig10.wav"
+        Sound_und_Laenge(1, 0) = "/Sound/Richtig1.wav"
+        Sound_und_Laenge(2, 0) = "/Sound/Richtig2.wav"
+        Sound_und_Laenge(3, 0) = "/Sound/Richtig3.wav"
+        Sound_und_Laenge(4, 0) = "/Sound/Richtig4.wav"
+        Sound_und_Laenge(5, 0) = "/Sound/Richtig5.wav"
+        Sound_und_Laenge(6, 0) = "/Sound/Richtig6.wav"
+        Sound_und_Laenge(7, 0) = "/Sound/Richtig7.wav"
+        Sound_und_Laenge(8, 0) = "/Sound/Richtig8.wav"
+        Sound_und_Laenge(9, 0) = "/Sound/Richtig9.wav"
+        Sound_und_Laenge(10, 0) = "/Sound/Richtig10.wav"
     End Sub
 
     ''' <summary>
@@ -495,30 +495,30 @@ Partial Public Class Menue_MDV
     ''' </summary>
     Sub Soundzeiten_laden()
         Dim A, i As Int16 : i = 4 : A = 0
-        Soundzeiten = System.IO.File.ReadAllText(Pfad & "\Sound\Soundzeiten.txt")
+        Soundzeiten = System.IO.File.ReadAllText(Pfad & "/Sound/Soundzeiten.txt")
         For i2 As Int16 = 1 To 10
             Sound_und_Laenge(i2, 1) = Soundzeiten.Substring(A, i)
             A = A + 5
         Next i2
-        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "\Texte\Dichte_Info_1.txt")
-        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "\Texte\Dichte_Info_2.txt")
+        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "/Texte/Dichte_Info_1.txt")
+        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "/Texte/Dichte_Info_2.txt")
     End Sub
 
     Sub Aufforderungen_laden()
         For ii As Int16 = 1 To 7
-            Aufforderungen(ii) = System.IO.File.ReadAllText(Pfad & "\Texte\Aufforderung_" & ii & ".txt")
+            Aufforderungen(ii) = System.IO.File.ReadAllText(Pfad & "/Texte/Aufforderung_" & ii & ".txt")
         Next ii
     End Sub
 
     Sub Texte_laden()
         For ii As Int16 = 1 To 5
-            Text_Auswertung(ii) = System.IO.File.ReadAllText(Pfad & "\Texte\Auswertung_" & ii & ".txt")
+            Text_Auswertung(ii) = System.IO.File.ReadAllText(Pfad & "/Texte/Auswertung_" & ii & ".txt")
         Next ii
     End Sub
 
     Sub Bilder_laden()
         For ii As Int16 = 1 To 8
-            Bilder(ii) = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\sprechen_" & ii & ".jpg")
+            Bilder(ii) = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/sprechen_" & ii & ".jpg")
         Next ii
     End Sub
 
@@ -534,9 +534,9 @@ Partial Public Class Menue_MDV
             rb_Sprache_nein.Checked = True
             gb_Brettspiel.Enabled = False
             Brettspiel = False
-            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
-            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             TestenToolStripMenuItem.Text = "Übungsmodus"
             Zeitgrenze = False
@@ -546,7 +546,7 @@ Partial Public Class Menue_MDV
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim IMG As System.Drawing.Image = System.Drawing.Bitmap.FromFile(Pfad & "\Bilder\KTH_Titel_Dichte_" & Bildzaehler & ".jpg")
+        Dim IMG As System.Drawing.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/KTH_Titel_Dichte_" & Bildzaehler & ".jpg")
         pb_Pythagoras.BackgroundImage = IMG
         Bildzaehler = Bildzaehler + 1
         ' Stops after the fourth title image. Bildzaehler must start at 1, which Form1_Load sets,

@@ -10,7 +10,7 @@ Partial Public Class Menue_MDV
             gb_Brettspiel.Enabled = True
             If rb_Brettspiel_ja.Checked = True Then
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 TestenToolStripMenuItem.Enabled = False
                 AufgabenDruckenToolStripMenuItem1.Enabled = False
@@ -22,7 +22,7 @@ Partial Public Class Menue_MDV
                 TestenToolStripMenuItem.Enabled = True
                 AufgabenDruckenToolStripMenuItem1.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             End If
         Else
             TestenToolStripMenuItem.Enabled = True
@@ -30,7 +30,7 @@ Partial Public Class Menue_MDV
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         End If
         If rb_Kopfrechnen_ja.Checked = True Then
             Kopfrechnen = True
@@ -122,7 +122,7 @@ Partial Public Class Menue_MDV
             ' its option group.
             If AZ_Spieler = 1 Then
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 rb_Brettspiel_nein.Checked = True
                 gb_Brettspiel.Enabled = False
             End If
@@ -190,8 +190,8 @@ Partial Public Class Menue_MDV
                         spieler = "m_1"
                     Else : spieler = "w_1"
                     End If
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & spieler & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\_" & spieler & ".jpg")
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & spieler & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & spieler & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
                         spieler = Spielerliste(2, 0)
@@ -199,8 +199,8 @@ Partial Public Class Menue_MDV
                         spieler = "m_2"
                     Else : spieler = "w_2"
                     End If
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & spieler & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\_" & spieler & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & spieler & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & spieler & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
                         spieler = Spielerliste(3, 0)
@@ -208,8 +208,8 @@ Partial Public Class Menue_MDV
                         spieler = "m_3"
                     Else : spieler = "w_3"
                     End If
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & spieler & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\_" & spieler & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & spieler & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & spieler & ".jpg")
             End Select
         Next
     End Sub
@@ -629,13 +629,13 @@ Partial Public Class Menue_MDV
             If AZ_Spieler = 1 Then gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             If AZ_Spieler > 1 Then
                 gb_Brettspiel.Enabled = True
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 Zeitgrenze = False
                 TestenToolStripMenuItem.Enabled = False
@@ -649,7 +649,7 @@ Partial Public Class Menue_MDV
                 gb_Brettspiel.Enabled = False
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If

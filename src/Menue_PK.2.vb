@@ -6,7 +6,7 @@ Partial Public Class Menue_PK
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Pfad must be set first, because every loader below builds its file paths from it.
         Pfad = Form_Start.Pfad
-        pb_UA.BackgroundImage = Image.FromFile(Pfad & "\Bilder\KTH_Titel_1.jpg")
+        pb_UA.BackgroundImage = Image.FromFile(Pfad & "/Bilder/KTH_Titel_1.jpg")
         Texte_laden()
         Aufforderungen_laden()
         Bilder_laden()
@@ -50,7 +50,7 @@ Partial Public Class Menue_PK
         ' are.
         If Not Arbeitsblatt_drucken Then    'Arbeitsblatt_drucken besitzt selbst Einstellungen 
             Brettspiel = False              'kein Brettspiel ohne SpielerNamen Eingabe
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = True
             TestenToolStripMenuItem.Enabled = True
@@ -477,23 +477,23 @@ Partial Public Class Menue_PK
 
 #Region "LW: Soundzeiten von Txt-Datei einlesen"
     Public Sub Sound_und_Laenge_definieren()
-        Sound_und_Laenge(1, 0) = "\sound\Richtig1.wav"           'Musik und Länge wird gebraucht, wenn richtig eingesessen wird, außer 1. Versuch
-        Sound_und_Laenge(2, 0) = "\sound\Richtig2.wav"
-        Sound_und_Laenge(3, 0) = "\sound\Richtig3.wav"
-        Sound_und_Laenge(4, 0) = "\sound\Richtig4.wav"
-        Sound_und_Laenge(5, 0) = "\sound\Richtig5.wav"
-        Sound_und_Laenge(6, 0) = "\sound\Richtig6.wav"
-        Sound_und_Laenge(7, 0) = "\sound\Richtig7.wav"
-        Sound_und_Laenge(8, 0) = "\sound\Richtig8.wav"
-        Sound_und_Laenge(9, 0) = "\sound\Richtig9.wav"
-        Sound_und_Laenge(10, 0) = "\sound\Richtig10.wav"
+        Sound_und_Laenge(1, 0) = "/Sound/Richtig1.wav"           'Musik und Länge wird gebraucht, wenn richtig eingesessen wird, außer 1. Versuch
+        Sound_und_Laenge(2, 0) = "/Sound/Richtig2.wav"
+        Sound_und_Laenge(3, 0) = "/Sound/Richtig3.wav"
+        Sound_und_Laenge(4, 0) = "/Sound/Richtig4.wav"
+        Sound_und_Laenge(5, 0) = "/Sound/Richtig5.wav"
+        Sound_und_Laenge(6, 0) = "/Sound/Richtig6.wav"
+        Sound_und_Laenge(7, 0) = "/Sound/Richtig7.wav"
+        Sound_und_Laenge(8, 0) = "/Sound/Richtig8.wav"
+        Sound_und_Laenge(9, 0) = "/Sound/Richtig9.wav"
+        Sound_und_Laenge(10, 0) = "/Sound/Richtig10.wav"
     End Sub
 
     Public Sub Soundzeiten_laden()
         Dim i As Int16
         Dim Laufvariable As Int16 = 4
         Dim Position As Int16 = 0
-        Soundzeiten = System.IO.File.ReadAllText(Pfad & "\Sound\Soundzeiten.txt")
+        Soundzeiten = System.IO.File.ReadAllText(Pfad & "/Sound/Soundzeiten.txt")
         For i = 1 To 10
             ' Soundzeiten.txt must hold ten 4-character fields, each followed by one separator
             ' character, read at offsets 0, 5, 10 … 45. The tenth read ends at character 49, so a
@@ -501,8 +501,8 @@ Partial Public Class Menue_PK
             Sound_und_Laenge(i, 1) = Soundzeiten.Substring(Position, Laufvariable)
             Position = Position + 5
         Next
-        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "\Texte\PK_Info_1.txt")
-        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "\Texte\PK_Info_2.txt")
+        lb_Info1.Text = System.IO.File.ReadAllText(Pfad & "/Texte/PK_Info_1.txt")
+        lb_Info2.Text = System.IO.File.ReadAllText(Pfad & "/Texte/PK_Info_2.txt")
     End Sub
 
 #End Region
@@ -543,9 +543,9 @@ Partial Public Class Menue_PK
                 rb_Sprache_nein.Checked = True
                 gb_Brettspiel.Enabled = False
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 rb_Brettspiel_nein.Checked = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             Else
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 Zeitgrenze = 0
@@ -595,7 +595,7 @@ Partial Public Class Menue_PK
         ' The pictures KTH_Titel_Pyr_1 to _4 are loaded in turn. Bildzaehler starts at 1 in
         ' Form1_Load. On the tick that loads picture 4 the counter reaches 5, and the picture box
         ' is cleared and the timer stopped.
-        Dim Bild As Drawing.Image = Image.FromFile(Pfad & "\Bilder\KTH_Titel_Pyr_" & Bildzaehler & ".jpg")
+        Dim Bild As Drawing.Image = Image.FromFile(Pfad & "/Bilder/KTH_Titel_Pyr_" & Bildzaehler & ".jpg")
         pb_UA.BackgroundImage = Bild
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler > 4 Then
@@ -623,7 +623,7 @@ Partial Public Class Menue_PK
         For i_ As Int16 = 1 To 7
             ' The files Aufforderung_1 to _7 must all exist. A missing file throws here while the
             ' form is loading.
-            Aufforderungen(i_) = System.IO.File.ReadAllText(Pfad & "\Texte\Aufforderung_" & i_ & ".txt")
+            Aufforderungen(i_) = System.IO.File.ReadAllText(Pfad & "/Texte/Aufforderung_" & i_ & ".txt")
         Next
     End Sub
 
@@ -635,7 +635,7 @@ Partial Public Class Menue_PK
         For i_ As Int16 = 1 To 8
             ' The pictures sprechen_1 to _8 are needed. Image.FromFile throws if one of them is
             ' missing.
-            Bilder(i_) = Image.FromFile(Pfad & "\Bilder\sprechen_" & i_ & ".jpg")
+            Bilder(i_) = Image.FromFile(Pfad & "/Bilder/sprechen_" & i_ & ".jpg")
         Next
     End Sub
 
@@ -646,7 +646,7 @@ Partial Public Class Menue_PK
     Sub Texte_laden()
         For i As Int16 = 1 To 5
             ' The texts Auswertung_1 to _5 are read into Text_Auswertung(1..5).
-            Text_Auswertung(i) = System.IO.File.ReadAllText(Pfad & "\Texte\Auswertung_" & i & ".txt")
+            Text_Auswertung(i) = System.IO.File.ReadAllText(Pfad & "/Texte/Auswertung_" & i & ".txt")
         Next
     End Sub
 

@@ -19,7 +19,7 @@ Partial Public Class Menue_PK
             ' the test and print menu items, and shows the dice picture.
             If rb_Brettspiel_ja.Checked = True Then         '--- Wuerfelspiel
                 Brettspiel = True                          '     Mitteilung über das Brettspiel an das Hauptprogramm
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 ' The text of this menu item doubles as the mode flag; the speech checks compare
                 ' it with "Testmodus".
                 TestenToolStripMenuItem.Text = "Übungsmodus"
@@ -33,7 +33,7 @@ Partial Public Class Menue_PK
                 TestenToolStripMenuItem.Enabled = True
                 AufgabenDruckenToolStripMenuItem.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             End If
         Else        '--- Wenn nur ein Spieler spielen soll, werden alle Teile der Einstellungen aktiviert
             TestenToolStripMenuItem.Enabled = True
@@ -41,7 +41,7 @@ Partial Public Class Menue_PK
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         End If
         '--- Hier wird die Chechboxmenueinformation ausgewertet, ob es sich um eine Zufallsauswahl
         '    handelt oder nicht
@@ -155,7 +155,7 @@ Partial Public Class Menue_PK
         Else
             If AZ_Spieler = 1 Then
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 rb_Brettspiel_nein.Checked = True
                 gb_Brettspiel.Enabled = False
             End If
@@ -233,10 +233,10 @@ Partial Public Class Menue_PK
                     ' Spielerliste(1, 0). Every name set in restaurieren therefore needs both a
                     ' "<name>.jpg" and a "_<name>.jpg" file in Bilder, and Image.FromFile throws
                     ' if either is missing.
-                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "\Bilder\" & Figur & ".jpg")       '--- Spielfigurenelemente zuweisen
+                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "/Bilder/" & Figur & ".jpg")       '--- Spielfigurenelemente zuweisen
                     ' Slots 4 to 6 hold the underscore images that Mitspieler_anzeigen shows, and
                     ' slots 1 to 3 hold the plain images. Player n always uses slots n and n + 3.
-                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "\Bilder\_" & Figur & ".jpg")       '--- Spielfigurenelemente zuweisen
+                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "/Bilder/_" & Figur & ".jpg")       '--- Spielfigurenelemente zuweisen
                 Case 2                                              '--- Spielfiguregruppe 2 laden
                     If Eigene_Wahl = False Then
                         Figur = Spielerliste(2, 0)
@@ -247,8 +247,8 @@ Partial Public Class Menue_PK
                             Figur = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "\Bilder\" & Figur & ".jpg")
-                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "\Bilder\_" & Figur & ".jpg")
+                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "/Bilder/" & Figur & ".jpg")
+                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "/Bilder/_" & Figur & ".jpg")
                 Case 3                                              '--- Spielfiguregruppe 3 laden
                     If Eigene_Wahl = False Then
                         Figur = Spielerliste(3, 0)
@@ -259,8 +259,8 @@ Partial Public Class Menue_PK
                             Figur = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "\Bilder\" & Figur & ".jpg")
-                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "\Bilder\_" & Figur & ".jpg")
+                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "/Bilder/" & Figur & ".jpg")
+                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "/Bilder/_" & Figur & ".jpg")
             End Select
         Next
 
@@ -617,7 +617,7 @@ Partial Public Class Menue_PK
             If AZ_Spieler = 1 Then gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             ' With fewer than two players the toggle is refused, set back to "no" and explained by
             ' a message.
@@ -625,7 +625,7 @@ Partial Public Class Menue_PK
                 gb_Brettspiel.Enabled = True
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 Zeitgrenze = False
                 TestenToolStripMenuItem.Enabled = False
@@ -639,7 +639,7 @@ Partial Public Class Menue_PK
                 gb_Brettspiel.Enabled = False
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If

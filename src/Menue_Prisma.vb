@@ -15,7 +15,7 @@ Partial Public Class Menue_Prisma
                 ' locked, and printing and the time limit are switched off. lb_Wuerfelspiel_Click
                 ' applies the same set, so change both together.
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 TestenToolStripMenuItem.Enabled = False
                 AufgabenDruckenToolStripMenuItem.Enabled = False
@@ -27,7 +27,7 @@ Partial Public Class Menue_Prisma
                 TestenToolStripMenuItem.Enabled = True
                 AufgabenDruckenToolStripMenuItem.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
 
             End If
         Else
@@ -36,7 +36,7 @@ Partial Public Class Menue_Prisma
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         End If
 
         If rb_zufall_ja.Checked Then
@@ -142,7 +142,7 @@ Partial Public Class Menue_Prisma
 
         If AZ_Spieler = 1 Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = False
         End If
@@ -211,8 +211,8 @@ Partial Public Class Menue_Prisma
                         End If
                     End If
 
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & S & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\" & "_" & S & ".jpg")
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & S & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/" & "_" & S & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
                         S = Spielerliste(2, 0)
@@ -224,8 +224,8 @@ Partial Public Class Menue_Prisma
                         End If
                     End If
 
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & S & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\" & "_" & S & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & S & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/" & "_" & S & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
                         S = Spielerliste(3, 0)
@@ -237,8 +237,8 @@ Partial Public Class Menue_Prisma
                         End If
                     End If
 
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & S & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\" & "_" & S & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & S & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/" & "_" & S & ".jpg")
             End Select
         Next
     End Sub
@@ -651,13 +651,13 @@ Partial Public Class Menue_Prisma
 
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             If AZ_Spieler > 1 Then
                 gb_Brettspiel.Enabled = True
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 Zeitgrenze = False
                 TestenToolStripMenuItem.Enabled = False
@@ -671,7 +671,7 @@ Partial Public Class Menue_Prisma
                 gb_Brettspiel.Enabled = False
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
 

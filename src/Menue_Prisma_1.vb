@@ -12,7 +12,7 @@ Partial Public Class Menue_Prisma
         ' Pfad must be set before any of the following loaders, since all of them build file paths
         ' from it. Each of them throws if a file is missing.
         Pfad = Form_Start.Pfad
-        pb_UA.BackgroundImage = Image.FromFile(Pfad + "\Bilder\KTH_Titel_1.jpg")   'UA = Übungsaufgaben
+        pb_UA.BackgroundImage = Image.FromFile(Pfad + "/Bilder/KTH_Titel_1.jpg")   'UA = Übungsaufgaben
         Aufforderungen_laden()
         Bilder_laden()
         Texte_laden()
@@ -56,7 +56,7 @@ Partial Public Class Menue_Prisma
         ' left as the print mode set them.
         If Not Arbeitsblatt_drucken Then
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "/Bilder/Kein_Wuerfelspiel.jpg")
             rb_Brettspiel_nein.Checked = True
             gb_Brettspiel.Enabled = True
             TestenToolStripMenuItem.Enabled = True
@@ -446,16 +446,16 @@ Partial Public Class Menue_Prisma
     ''' Soundzeiten_laden.
     ''' </summary>
     Sub Sound_und_Laenge_definieren()
-        Sound_und_Laenge(1, 0) = "\sound\Richtig1.wav"
-        Sound_und_Laenge(2, 0) = "\sound\Richtig2.wav"
-        Sound_und_Laenge(3, 0) = "\sound\Richtig3.wav"
-        Sound_und_Laenge(4, 0) = "\sound\Richtig4.wav"
-        Sound_und_Laenge(5, 0) = "\sound\Richtig5.wav"
-        Sound_und_Laenge(6, 0) = "\sound\Richtig6.wav"
-        Sound_und_Laenge(7, 0) = "\sound\Richtig7.wav"
-        Sound_und_Laenge(8, 0) = "\sound\Richtig8.wav"
-        Sound_und_Laenge(9, 0) = "\sound\Richtig9.wav"
-        Sound_und_Laenge(10, 0) = "\sound\Richtig10.wav"
+        Sound_und_Laenge(1, 0) = "/Sound/Richtig1.wav"
+        Sound_und_Laenge(2, 0) = "/Sound/Richtig2.wav"
+        Sound_und_Laenge(3, 0) = "/Sound/Richtig3.wav"
+        Sound_und_Laenge(4, 0) = "/Sound/Richtig4.wav"
+        Sound_und_Laenge(5, 0) = "/Sound/Richtig5.wav"
+        Sound_und_Laenge(6, 0) = "/Sound/Richtig6.wav"
+        Sound_und_Laenge(7, 0) = "/Sound/Richtig7.wav"
+        Sound_und_Laenge(8, 0) = "/Sound/Richtig8.wav"
+        Sound_und_Laenge(9, 0) = "/Sound/Richtig9.wav"
+        Sound_und_Laenge(10, 0) = "/Sound/Richtig10.wav"
     End Sub
 
     Sub Soundzeiten_laden()
@@ -465,13 +465,13 @@ Partial Public Class Menue_Prisma
         ' The file is read as fixed-width fields: each time is 4 characters and the next starts 5
         ' characters later, so there is one separator between them. The tenth field starts at 45,
         ' so the file needs at least 49 characters or Substring throws.
-        Soundzeiten = File.ReadAllText(Pfad + "\Sound\Soundzeiten.txt")
+        Soundzeiten = File.ReadAllText(Pfad + "/Sound/Soundzeiten.txt")
         For K100 = 1 To 10
             Sound_und_Laenge(K100, 1) = Soundzeiten.Substring(Z, ZZ)
             Z = Z + 5
         Next K100
-        lb_Info1.Text = File.ReadAllText(Pfad + "\Texte\Prisma_Info_1.txt")
-        lb_Info2.Text = File.ReadAllText(Pfad + "\Texte\Prisma_Info_2.txt")
+        lb_Info1.Text = File.ReadAllText(Pfad + "/Texte/Prisma_Info_1.txt")
+        lb_Info2.Text = File.ReadAllText(Pfad + "/Texte/Prisma_Info_2.txt")
     End Sub
 
     Private Sub LevelEinstellenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LevelEinstellenToolStripMenuItem.Click
@@ -510,7 +510,7 @@ Partial Public Class Menue_Prisma
             gb_Brettspiel.Enabled = False
             Brettspiel = False
             rb_Brettspiel_nein.Checked = True
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             TestenToolStripMenuItem.Text = "Übungsmodus"
             Zeitgrenze = False
@@ -549,7 +549,7 @@ Partial Public Class Menue_Prisma
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad + "/Bilder/Kein_Wuerfelspiel.jpg")
             LW = 14 ' Druckeinstellungen
         End If
 
@@ -561,7 +561,7 @@ Partial Public Class Menue_Prisma
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim max_paint As Image
-        max_paint = Image.FromFile(Pfad + "\Bilder\KTH_Titel_Pr_" & Bildzaehler & ".jpg")
+        max_paint = Image.FromFile(Pfad + "/Bilder/KTH_Titel_Pr_" & Bildzaehler & ".jpg")
         pb_UA.BackgroundImage = max_paint
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler > 4 Then
@@ -583,22 +583,22 @@ Partial Public Class Menue_Prisma
     Sub Texte_laden()
         Dim z As Short
         For z = 1 To 5
-            Text_Auswertung(z) = File.ReadAllText(Pfad + "\Texte\Auswertung_" & z & ".txt")
+            Text_Auswertung(z) = File.ReadAllText(Pfad + "/Texte/Auswertung_" & z & ".txt")
         Next
     End Sub
     Sub Aufforderungen_laden()
         Dim z As Int16
         For z = 1 To 7
-            Aufforderungen(z) = File.ReadAllText(Pfad + "\Texte\Aufforderung_" & z & ".txt")
+            Aufforderungen(z) = File.ReadAllText(Pfad + "/Texte/Aufforderung_" & z & ".txt")
         Next
     End Sub
 
     Sub Bilder_laden()
         Dim z As Int16
         For z = 1 To 8
-            Bilder(z) = Image.FromFile(Pfad + "\Bilder\sprechen_" & z & ".jpg")
+            Bilder(z) = Image.FromFile(Pfad + "/Bilder/sprechen_" & z & ".jpg")
         Next
-        Bilder(9) = Image.FromFile(Pfad + "\Bilder\Hinweis.jpg")
+        Bilder(9) = Image.FromFile(Pfad + "/Bilder/Hinweis.jpg")
     End Sub
 
 End Class

@@ -722,7 +722,7 @@ Public Class Rechenblatt_Einheiten
         Aufgabe = Umrechnungszahl
         Select Case Auswahl(Einheit)
             Case "Längeneinheiten"
-                Bild = Bitmap.FromFile(Pfad & "\Bilder\Laenge.jpg") : pb_MassFigur.Image = Bild
+                Bild = Bitmap.FromFile(Pfad & "/Bilder/Laenge.jpg") : pb_MassFigur.Image = Bild
                 g = CShort(RND.Next(1, 6))
                 ' k 1..2 only uses the first two factor columns; hard mode opens all four.
                 If Schwierigkeitsgrad = True Then k = CShort(RND.Next(1, 5)) Else _
@@ -733,7 +733,7 @@ Public Class Rechenblatt_Einheiten
                 Einheiten_Laenge(g, k + 4) : Einheit_2 = Welche_Einheit(g0) : _
                 Loesung = Umrechnungszahl : lb_Loesung.Text = g0
             Case "Flächeneinheiten"
-                Bild = Bitmap.FromFile(Pfad & "\Bilder\Flaeche.jpg") : pb_MassFigur.Image = Bild
+                Bild = Bitmap.FromFile(Pfad & "/Bilder/Flaeche.jpg") : pb_MassFigur.Image = Bild
                 g = CShort(RND.Next(1, 8))
                 If Schwierigkeitsgrad = True Then k = CShort(RND.Next(1, 5)) Else _
                 k = CShort(RND.Next(1, 3))
@@ -743,7 +743,7 @@ Public Class Rechenblatt_Einheiten
                              g0 = Einheiten_Flaeche(g, k + 4) : Einheit_2 = Welche_Einheit(g0) : _
                              Loesung = Umrechnungszahl : lb_Loesung.Text = g0
             Case "Volumeneinheiten"
-                Bild = Bitmap.FromFile(Pfad & "\Bilder\Raum.jpg") : pb_MassFigur.Image = Bild
+                Bild = Bitmap.FromFile(Pfad & "/Bilder/Raum.jpg") : pb_MassFigur.Image = Bild
                 ' Easy mode draws source rows 1..3, hard mode rows 1..5, so the last row is never
                 ' the source unit.
                 g = CShort(RND.Next(1, 4))
@@ -758,7 +758,7 @@ Public Class Rechenblatt_Einheiten
                     g0 = Einheiten_Raum(g, k + 4) : Einheit_2 = Welche_Einheit(g0) : Loesung = Umrechnungszahl : _
                     lb_Loesung.Text = g0
             Case "Gewichtseinheiten"
-                Bild = Bitmap.FromFile(Pfad & "\Bilder\Waage.jpg") : pb_MassFigur.Image = Bild
+                Bild = Bitmap.FromFile(Pfad & "/Bilder/Waage.jpg") : pb_MassFigur.Image = Bild
                 ' Easy mode draws rows 1..3, hard mode rows 1..6, so the last row is never the
                 ' source unit.
                 g = CShort(RND.Next(1, 4))
@@ -772,7 +772,7 @@ Public Class Rechenblatt_Einheiten
                     lb_Benennung_A.Text = g0 : j = CDbl(Einheiten_Masse(g, k)) : Umrechnungszahl *= j : _
                     g0 = Einheiten_Masse(g, k + 4) : Einheit_2 = Welche_Einheit(g0) : Loesung = Umrechnungszahl : lb_Loesung.Text = g0
             Case "Zeiteinheiten"
-                Bild = Bitmap.FromFile(Pfad & "\Bilder\Zeit.jpg") : pb_MassFigur.Image = Bild
+                Bild = Bitmap.FromFile(Pfad & "/Bilder/Zeit.jpg") : pb_MassFigur.Image = Bild
                 g = CShort(RND.Next(1, 5))
                 If Schwierigkeitsgrad = True Then k = CShort(RND.Next(1, 5)) Else _
                 k = CShort(RND.Next(1, 3))
@@ -823,22 +823,22 @@ Public Class Rechenblatt_Einheiten
         While KK < 10
             ' Files Kommentar_1..10 fill slots 0..9; a missing file makes ReadAllText throw while
             ' the form loads.
-            Komm_Richtig(KK) = System.IO.File.ReadAllText(Pfad & "\Texte\Kommentar_" & KK + 1 & ".txt")
+            Komm_Richtig(KK) = System.IO.File.ReadAllText(Pfad & "/Texte/Kommentar_" & KK + 1 & ".txt")
             KK += 1
         End While
     End Sub
     Public Sub Aufforderungen_laden()
         ' Slots 1..7 are filled; the code uses slots 3 to 7.
         For i As Short = 1 To 7
-            Aufforderungen(i) = System.IO.File.ReadAllText(Pfad & "\Texte\Aufforderung_" & i & ".txt")
+            Aufforderungen(i) = System.IO.File.ReadAllText(Pfad & "/Texte/Aufforderung_" & i & ".txt")
         Next
     End Sub
     Public Sub Bilder_laden()
         ' Slots 1..8 hold the speaking animation frames and slot 9 the resting picture.
         For i As Short = 1 To 8
-            Bilder(i) = Bitmap.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg")
+            Bilder(i) = Bitmap.FromFile(Pfad & "/Bilder/sprechen_" & i & ".jpg")
         Next
-        Bilder(9) = Bitmap.FromFile(Pfad & "\Bilder\Hinweis.jpg")
+        Bilder(9) = Bitmap.FromFile(Pfad & "/Bilder/Hinweis.jpg")
     End Sub
     Private Sub bn_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bn_Hilfe.Click
         Sprechen_abbrechen()
@@ -852,7 +852,7 @@ Public Class Rechenblatt_Einheiten
     ''' 200 ms per tick, 3100 ms stops on the 16th tick.
     ''' </summary>
     Public Sub Auffordern(ByVal Sounddatei As String, ByVal Laenge As Integer)
-        Pfadname = "\sound\" & Sounddatei & ".wav"
+        Pfadname = "/Sound/" & Sounddatei & ".wav"
         Soundzeit = Laenge
         pb_Hinweis.BackgroundImage = Bilder(9)
         Sprechen()
@@ -866,13 +866,13 @@ Public Class Rechenblatt_Einheiten
         Sprechen()
     End Sub
     Public Sub falsch()
-        Pfadname = "\sound\Falsch.wav"
+        Pfadname = "/Sound/Falsch.wav"
         Soundzeit = 2600
         pb_Hinweis.BackgroundImage = Bilder(9)
         Sprechen()
     End Sub
     Public Sub Hinweis()
-        Pfadname = "\sound\Ergebnis.wav"
+        Pfadname = "/Sound/Ergebnis.wav"
         Soundzeit = 1700
         pb_Hinweis.BackgroundImage = Bilder(9)
         Sprechen()
@@ -901,7 +901,7 @@ Public Class Rechenblatt_Einheiten
     End Sub
     Public Sub Sprechen_abbrechen()
         If Musik = True Then Timer1.Enabled = False : pb_Hinweis.Image = Bilder(9) : _
-        StopUhr.Reset() : My.Computer.Audio.Play(Pfad & "\sound\Leer.wav", AudioPlayMode.Background)
+        StopUhr.Reset() : My.Computer.Audio.Play(Pfad & "/Sound/Leer.wav", AudioPlayMode.Background)
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Frames 1..8 cycle; Bilder(9) is the resting picture shown when the sound is over.
@@ -1000,18 +1000,18 @@ Public Class Rechenblatt_Einheiten
                 Case 1
                     If Eigene_Wahl = False Then Dateiname = Spielerliste(1, 0) Else _
                         If Spielerliste(1, 1) = "m" Then Dateiname = "m_1" Else Dateiname = "w_1"
-                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "\Bilder\" & Dateiname & ".jpg")
-                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "\Bilder\_" & Dateiname & ".jpg")
+                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "/Bilder/" & Dateiname & ".jpg")
+                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "/Bilder/_" & Dateiname & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then Dateiname = Spielerliste(2, 0) Else _
                         If Spielerliste(2, 1) = "m" Then Dateiname = "m_2" Else Dateiname = "w_2"
-                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "\Bilder\" & Dateiname & ".jpg")
-                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "\Bilder\_" & Dateiname & ".jpg")
+                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "/Bilder/" & Dateiname & ".jpg")
+                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "/Bilder/_" & Dateiname & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then Dateiname = Spielerliste(3, 0) Else _
                         If Spielerliste(3, 1) = "m" Then Dateiname = "m_3" Else Dateiname = "w_3"
-                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "\Bilder\" & Dateiname & ".jpg")
-                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "\Bilder\_" & Dateiname & ".jpg")
+                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "/Bilder/" & Dateiname & ".jpg")
+                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "/Bilder/_" & Dateiname & ".jpg")
             End Select
         Next
     End Sub

@@ -914,14 +914,14 @@ Public Class Rechenblatt_MDV
         ' lädt die Kommentare beim rechten Eingabefeld ein:
         For Zaehler As Short = 0 To 9
             ' Kommentar_1 to Kommentar_10 fill indices 0 to 9. A missing file throws during Load.
-            Komm_Richtig(Zaehler) = IO.File.ReadAllText(Pfad + "\Texte\" & "Kommentar_" & Zaehler + 1 & ".txt")
+            Komm_Richtig(Zaehler) = IO.File.ReadAllText(Pfad + "/Texte/" & "Kommentar_" & Zaehler + 1 & ".txt")
         Next
     End Sub
     Sub Aufforderungen_Dichte_laden()
         ' lädt die Kommentare und Ergebnisse zur Dichte und Masse und Volumen-Berechnung
 
         For Zaehler As Short = 1 To 5
-            Aufforderungen_Dichte(Zaehler) = IO.File.ReadAllText(Pfad + "\Texte\" & "Dichte_" & Zaehler & ".txt")
+            Aufforderungen_Dichte(Zaehler) = IO.File.ReadAllText(Pfad + "/Texte/" & "Dichte_" & Zaehler & ".txt")
         Next
     End Sub
     Private Sub bn_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Hilfe.Click
@@ -945,7 +945,7 @@ Public Class Rechenblatt_MDV
     End Sub
     Sub Auffordern(ByVal Sounddatei As String, ByVal Laenge As Int32)
         'Lädt und spielt Aufforderungen
-        Pfadname = "\sound\" & Sounddatei & ".wav"
+        Pfadname = "/Sound/" & Sounddatei & ".wav"
         Soundzeit = Laenge
         Sprechen()
     End Sub
@@ -958,14 +958,14 @@ Public Class Rechenblatt_MDV
     End Sub
     Sub falsch()
         'Lädt und spielt negativeRückmeldung
-        Pfadname = ("\sound\Falsch.wav")
+        Pfadname = ("/Sound/Falsch.wav")
         Soundzeit = 2600
 
         Sprechen()
     End Sub
     Sub Hinweis()
         'Lädt und spielt Ergebnishinweise
-        Pfadname = "\sound\Ergebnis.wav"
+        Pfadname = "/Sound/Ergebnis.wav"
         Soundzeit = 1700
 
         Sprechen()
@@ -985,7 +985,7 @@ Public Class Rechenblatt_MDV
             pb_Hinweis.Image = Nothing
             StopUhr.Reset()
             ' Starting Leer.wav in the background replaces a prompt that is still playing.
-            My.Computer.Audio.Play(Pfad + "\sound\Leer.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play(Pfad + "/Sound/Leer.wav", AudioPlayMode.Background)
         End If
 
     End Sub
@@ -1068,8 +1068,8 @@ Public Class Rechenblatt_MDV
                     Else
                         bilddatei = "w_1"
                     End If
-                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "\Bilder\" & bilddatei & ".jpg")
-                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "\Bilder\_" & bilddatei & ".jpg")
+                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "/Bilder/" & bilddatei & ".jpg")
+                    Spielfiguren(4) = Bitmap.FromFile(Pfad & "/Bilder/_" & bilddatei & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
                         bilddatei = Spielerliste(2, 0)
@@ -1078,8 +1078,8 @@ Public Class Rechenblatt_MDV
                     Else
                         bilddatei = "w_2"
                     End If
-                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "\Bilder\" & bilddatei & ".jpg")
-                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "\Bilder\_" & bilddatei & ".jpg")
+                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "/Bilder/" & bilddatei & ".jpg")
+                    Spielfiguren(5) = Bitmap.FromFile(Pfad & "/Bilder/_" & bilddatei & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
                         bilddatei = Spielerliste(3, 0)
@@ -1088,8 +1088,8 @@ Public Class Rechenblatt_MDV
                     Else
                         bilddatei = "w_3"
                     End If
-                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "\Bilder\" & bilddatei & ".jpg")
-                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "\Bilder\_" & bilddatei & ".jpg")
+                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "/Bilder/" & bilddatei & ".jpg")
+                    Spielfiguren(6) = Bitmap.FromFile(Pfad & "/Bilder/_" & bilddatei & ".jpg")
             End Select
         Next
     End Sub

@@ -487,9 +487,9 @@ Partial Public Class Rechenblatt_PK
         ' Bilder
 
         If (Aufgabenart = 1) Then   ' Pyramide wird senkrecht angezeigt
-            Bild = Image.FromFile(Pfad + "\Bilder\Pyramide.jpg")
+            Bild = Image.FromFile(Pfad + "/Bilder/Pyramide.jpg")
         Else    ' Pyramide wird als Netz angezeigt
-            Bild = Image.FromFile(Pfad + "\Bilder\Pyramide_Netz.jpg")
+            Bild = Image.FromFile(Pfad + "/Bilder/Pyramide_Netz.jpg")
         End If
 
         pb_GeoFigur.Image = Bild

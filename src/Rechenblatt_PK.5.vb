@@ -132,7 +132,7 @@ Partial Public Class Rechenblatt_PK
         lb_Aufgabe1.Visible = True
         pb_Aufgabe2.Visible = True
         lb_Aufgabe2.Visible = True
-        Bild = Bitmap.FromFile(Pfad & "\Bilder\Kegel" & ".jpg")
+        Bild = Bitmap.FromFile(Pfad & "/Bilder/Kegel" & ".jpg")
         pb_GeoFigur.Image = Bild
         If Aufgabe_in_die_Datei Then
             ' The cone has only two givens, so the third text is empty.
@@ -567,7 +567,7 @@ Partial Public Class Rechenblatt_PK
         For i = 0 To 9
             ' Files are numbered from 1 but stored from slot 0. ReadAllText throws if one of them
             ' is missing.
-            Komm_Richtig(i) = System.IO.File.ReadAllText(Pfad & "\Texte\Kommentar_" & (i + 1) & ".txt")
+            Komm_Richtig(i) = System.IO.File.ReadAllText(Pfad & "/Texte/Kommentar_" & (i + 1) & ".txt")
         Next
     End Sub
 
@@ -646,7 +646,7 @@ Partial Public Class Rechenblatt_PK
     Public Sub Auffordern(ByVal Sounddatei As String, ByVal Laenge As Integer)
         'Soundlänge nötig, weil nur dann die angegebene Dauer abgewartet wird.
         'Dafür ist Form Pause selbst zuständig
-        Pfadname = "\sound\" & Sounddatei & ".wav"
+        Pfadname = "/Sound/" & Sounddatei & ".wav"
         ' Laenge is the same kind of length value stored in column 0 of Sounddatei.
         Soundzeit = Laenge
         Sprechen()
@@ -654,30 +654,30 @@ Partial Public Class Rechenblatt_PK
 
     Public Sub Formelzeichen_K_laden()
         ' Bitmap.FromFile keeps the file open for as long as the image is alive.
-        Formelzeichen_K(1) = Bitmap.FromFile(Pfad & "\Bilder\r.jpg")
-        Formelzeichen_K(2) = Bitmap.FromFile(Pfad & "\Bilder\d.jpg")
-        Formelzeichen_K(3) = Bitmap.FromFile(Pfad & "\Bilder\U.jpg")
-        Formelzeichen_K(4) = Bitmap.FromFile(Pfad & "\Bilder\F.jpg")
-        Formelzeichen_K(5) = Bitmap.FromFile(Pfad & "\Bilder\hk.jpg")
-        Formelzeichen_K(6) = Bitmap.FromFile(Pfad & "\Bilder\V.jpg")
-        Formelzeichen_K(7) = Bitmap.FromFile(Pfad & "\Bilder\s.jpg")
-        Formelzeichen_K(8) = Bitmap.FromFile(Pfad & "\Bilder\M.jpg")
-        Formelzeichen_K(9) = Bitmap.FromFile(Pfad & "\Bilder\O.jpg")
+        Formelzeichen_K(1) = Bitmap.FromFile(Pfad & "/Bilder/r.jpg")
+        Formelzeichen_K(2) = Bitmap.FromFile(Pfad & "/Bilder/d.jpg")
+        Formelzeichen_K(3) = Bitmap.FromFile(Pfad & "/Bilder/U.jpg")
+        Formelzeichen_K(4) = Bitmap.FromFile(Pfad & "/Bilder/F.jpg")
+        Formelzeichen_K(5) = Bitmap.FromFile(Pfad & "/Bilder/hk.jpg")
+        Formelzeichen_K(6) = Bitmap.FromFile(Pfad & "/Bilder/V.jpg")
+        Formelzeichen_K(7) = Bitmap.FromFile(Pfad & "/Bilder/s.jpg")
+        Formelzeichen_K(8) = Bitmap.FromFile(Pfad & "/Bilder/M.jpg")
+        Formelzeichen_K(9) = Bitmap.FromFile(Pfad & "/Bilder/O.jpg")
 
     End Sub
 
     Public Sub Formelzeichen_P_laden()
-        Formelzeichen_P(0) = Bitmap.FromFile(Pfad & "\Bilder\a.jpg")
-        Formelzeichen_P(1) = Bitmap.FromFile(Pfad & "\Bilder\b.jpg")
-        Formelzeichen_P(2) = Bitmap.FromFile(Pfad & "\Bilder\U.jpg")
-        Formelzeichen_P(3) = Bitmap.FromFile(Pfad & "\Bilder\F.jpg")
-        Formelzeichen_P(4) = Bitmap.FromFile(Pfad & "\Bilder\hk.jpg")
-        Formelzeichen_P(5) = Bitmap.FromFile(Pfad & "\Bilder\V.jpg")
-        Formelzeichen_P(6) = Bitmap.FromFile(Pfad & "\Bilder\ha.jpg")
-        Formelzeichen_P(7) = Bitmap.FromFile(Pfad & "\Bilder\hb.jpg")
-        Formelzeichen_P(8) = Bitmap.FromFile(Pfad & "\Bilder\s.jpg")
-        Formelzeichen_P(9) = Bitmap.FromFile(Pfad & "\Bilder\M.jpg")
-        Formelzeichen_P(10) = Bitmap.FromFile(Pfad & "\Bilder\O.jpg")
+        Formelzeichen_P(0) = Bitmap.FromFile(Pfad & "/Bilder/a.jpg")
+        Formelzeichen_P(1) = Bitmap.FromFile(Pfad & "/Bilder/b.jpg")
+        Formelzeichen_P(2) = Bitmap.FromFile(Pfad & "/Bilder/U.jpg")
+        Formelzeichen_P(3) = Bitmap.FromFile(Pfad & "/Bilder/F.jpg")
+        Formelzeichen_P(4) = Bitmap.FromFile(Pfad & "/Bilder/hk.jpg")
+        Formelzeichen_P(5) = Bitmap.FromFile(Pfad & "/Bilder/V.jpg")
+        Formelzeichen_P(6) = Bitmap.FromFile(Pfad & "/Bilder/ha.jpg")
+        Formelzeichen_P(7) = Bitmap.FromFile(Pfad & "/Bilder/hb.jpg")
+        Formelzeichen_P(8) = Bitmap.FromFile(Pfad & "/Bilder/s.jpg")
+        Formelzeichen_P(9) = Bitmap.FromFile(Pfad & "/Bilder/M.jpg")
+        Formelzeichen_P(10) = Bitmap.FromFile(Pfad & "/Bilder/O.jpg")
     End Sub
 
     Public Sub richtig()
@@ -692,7 +692,7 @@ Partial Public Class Rechenblatt_PK
     Public Sub Richtig_1()
         If Musik Then
             ' WaitToComplete blocks the UI thread until the sound ends.
-            My.Computer.Audio.Play(Pfad & "\Sound\Richtig.wav", AudioPlayMode.WaitToComplete)
+            My.Computer.Audio.Play(Pfad & "/Sound/Richtig.wav", AudioPlayMode.WaitToComplete)
         End If
     End Sub
 End Class

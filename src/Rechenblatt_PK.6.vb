@@ -4,13 +4,13 @@ Partial Public Class Rechenblatt_PK
 
     'Gemeinsam genutzte Subprogramme 1.  Bilddarstellung im Fehler- und Erklärvideo Hinweis/Auswertung
     Public Sub falsch()
-        Pfadname = "\sound\Falsch.wav"
+        Pfadname = "/Sound/Falsch.wav"
         ' 2600 ms is how long the picture sequence runs with this sound.
         Soundzeit = 2600
         Sprechen()
     End Sub
     Public Sub Hinweis()
-        Pfadname = "\sound\Ergebnis.wav"
+        Pfadname = "/Sound/Ergebnis.wav"
         ' 1700 ms is how long the picture sequence runs with this sound.
         Soundzeit = 1700
         Sprechen()
@@ -39,7 +39,7 @@ Partial Public Class Rechenblatt_PK
             Timer1.Enabled = False
             pb_Hinweis.Image = Nothing
             StopUhr.Reset()
-            My.Computer.Audio.Play(Pfad & "\sound\Leer.wav", Microsoft.VisualBasic.AudioPlayMode.Background) 'Unterbricht den Standardsound
+            My.Computer.Audio.Play(Pfad & "/Sound/Leer.wav", Microsoft.VisualBasic.AudioPlayMode.Background) 'Unterbricht den Standardsound
         End If
     End Sub
 
@@ -86,8 +86,8 @@ Partial Public Class Rechenblatt_PK
                             Spielfigur = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\" & Spielfigur & ".jpg")
-                    Spielfiguren(4) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\_" & Spielfigur & ".jpg")
+                    Spielfiguren(1) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/" & Spielfigur & ".jpg")
+                    Spielfiguren(4) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/_" & Spielfigur & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then 'Spielfiguren kamen ausgelost
                         Spielfigur = Spielerliste(2, 0)
@@ -98,8 +98,8 @@ Partial Public Class Rechenblatt_PK
                             Spielfigur = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\" & Spielfigur & ".jpg")
-                    Spielfiguren(5) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\_" & Spielfigur & ".jpg")
+                    Spielfiguren(2) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/" & Spielfigur & ".jpg")
+                    Spielfiguren(5) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/_" & Spielfigur & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then 'Spielfiguren kamen ausgelost
                         Spielfigur = Spielerliste(3, 0)
@@ -110,8 +110,8 @@ Partial Public Class Rechenblatt_PK
                             Spielfigur = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\" & Spielfigur & ".jpg")
-                    Spielfiguren(6) = Drawing.Bitmap.FromFile(Pfad & "\Bilder\_" & Spielfigur & ".jpg")
+                    Spielfiguren(3) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/" & Spielfigur & ".jpg")
+                    Spielfiguren(6) = Drawing.Bitmap.FromFile(Pfad & "/Bilder/_" & Spielfigur & ".jpg")
             End Select
         Next
     End Sub

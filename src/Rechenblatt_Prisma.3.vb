@@ -391,7 +391,7 @@ Partial Public Class Rechenblatt_Prisma
                                     ' Aufgabenart decides at which step a picture is swapped. With
                                     ' 2, test1 appears here and test2 two steps later; with 1,
                                     ' test1 appears one step later.
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test1 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(3) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung3.Visible = True                  'Loesung wird angezeigt
                                     lb_B3.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -399,7 +399,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 3
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True                  'Loesung wird angezeigt
                                     lb_B4.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -407,7 +407,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe4.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 4                              'Sound aktualisieren, aber nicht absenden (2.Zeile), da hier das richtige Einsetzen von 'wurde dran gedacht.... 5)
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen, Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     lb_Loesung5.Visible = True                  'Loesung wird angezeigt
                                     lb_B5.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -428,7 +428,7 @@ Partial Public Class Rechenblatt_Prisma
                             'im nachfolgenden else-Zweig werden die Durchläufe 1,2,4,5 abgehandelt
                             Select Case Nr_Durchlauf - 1
                                 Case 0
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(2) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angespw34rochen
                                     lb_Loesung2.Visible = True
                                     lb_B2.Visible = True
@@ -443,7 +443,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()
 
                                 Case 2
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True
                                     lb_B4.Visible = True
@@ -453,7 +453,7 @@ Partial Public Class Rechenblatt_Prisma
                                 Case 3
                                     lb_Loesung5.Visible = True
                                     lb_B5.Visible = True
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "\Bilder\" & test1 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen; Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     tb_Eingabe5.Visible = True                   'Eingabefeld wird angezeigt
                                     tb_Eingabe5.Select()              'Cursor wird ins Eingabefeld gesetzt

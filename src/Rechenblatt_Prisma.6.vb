@@ -373,11 +373,11 @@ Partial Public Class Rechenblatt_Prisma
         ' folder under Pfad, or Image.FromFile throws.
         If Aufgabenart = 1 Then
             ' Image.FromFile returns an Image, and it is narrowed to Bitmap here.
-            Bild = Image.FromFile(Pfad & "\Bilder" & "\Prisma_D.jpg")
+            Bild = Image.FromFile(Pfad & "/Bilder" & "/Prisma_D.jpg")
 
 
         Else
-            Bild = Image.FromFile(Pfad & "\Bilder" & "\Prisma_D_Netz.jpg")
+            Bild = Image.FromFile(Pfad & "/Bilder" & "/Prisma_D_Netz.jpg")
         End If
         pb_GeoFigur.Image = Bild
         lb_Aufgabe.Visible = True

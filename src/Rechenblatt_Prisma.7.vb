@@ -187,7 +187,7 @@ Partial Public Class Rechenblatt_Prisma
         End Select
 
         ' GeoFigur suchen und zuordnen
-        Bild = Image.FromFile(Pfad & "\Bilder\Zylinder.jpg")
+        Bild = Image.FromFile(Pfad & "/Bilder/Zylinder.jpg")
         pb_GeoFigur.Image = Bild
 
         lb_Aufgabe.Visible = True

@@ -306,7 +306,7 @@ Partial Public Class Rechenblatt_Prisma
         For Nr As Short = 0 To 9
             ' + binds tighter than &, so Nr + 1 is added first: Nr 0 reads Kommentar_1.txt and Nr
             ' 9 reads Kommentar_10.txt. ReadAllText throws if any of the ten files is missing.
-            Komm_Richtig(Nr) = System.IO.File.ReadAllText(Pfad & "\Texte\Kommentar_" & Nr + 1 & ".txt")
+            Komm_Richtig(Nr) = System.IO.File.ReadAllText(Pfad & "/Texte/Kommentar_" & Nr + 1 & ".txt")
         Next
     End Sub
 
@@ -343,10 +343,10 @@ Partial Public Class Rechenblatt_Prisma
     ''' <summary>
     ''' The parameter Sounddatei hides the class-level Sounddatei array inside this method. Laenge
     ''' is in milliseconds, as it is compared with StopUhr.ElapsedMilliseconds in Timer1_Tick;
-    ''' "Auswertung" gives Pfadname "\sound\Auswertung.wav", which Sprechen appends to Pfad.
+    ''' "Auswertung" gives Pfadname "/Sound/Auswertung.wav", which Sprechen appends to Pfad.
     ''' </summary>
     Sub Auffordern(ByVal Sounddatei As String, ByVal Laenge As Integer)
-        Pfadname = "\sound\" & Sounddatei & ".wav"
+        Pfadname = "/Sound/" & Sounddatei & ".wav"
         Soundzeit = Laenge
         pb_Hinweis.BackgroundImage = Bilder(9)
         Sprechen()
@@ -365,17 +365,17 @@ Partial Public Class Rechenblatt_Prisma
 
     Sub richtig_1()
         ' WaitToComplete blocks the UI thread until the sound has finished.
-        If Musik Then My.Computer.Audio.Play(Pfad & "\Sound\Richtig.wav", AudioPlayMode.WaitToComplete)
+        If Musik Then My.Computer.Audio.Play(Pfad & "/Sound/Richtig.wav", AudioPlayMode.WaitToComplete)
     End Sub
 
     Sub falsch()
-        Pfadname = "\sound\Falsch.wav"
+        Pfadname = "/Sound/Falsch.wav"
         Soundzeit = 2600
         Sprechen()
     End Sub
 
     Sub Hinweis()
-        Pfadname = "\sound\Ergebnis.wav"
+        Pfadname = "/Sound/Ergebnis.wav"
         Soundzeit = 1700
         Sprechen()
     End Sub
@@ -401,7 +401,7 @@ Partial Public Class Rechenblatt_Prisma
             ' A new background play replaces the running one, so the silent Leer.wav cuts the
             ' prompt off. Nothing here runs when Musik is off, since Sprechen then started
             ' nothing.
-            My.Computer.Audio.Play(Pfad & "\sound\Leer.wav", AudioPlayMode.Background)
+            My.Computer.Audio.Play(Pfad & "/Sound/Leer.wav", AudioPlayMode.Background)
         End If
     End Sub
 
@@ -449,8 +449,8 @@ Partial Public Class Rechenblatt_Prisma
                     End If
                     ' Bitmap.FromFile throws if the file is missing and keeps the file open while
                     ' the image lives.
-                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "\Bilder\" & Bildname & ".jpg")
-                    Spielfiguren(4) = (Bitmap.FromFile(Pfad & "\Bilder\_" & Bildname & ".jpg"))
+                    Spielfiguren(1) = Bitmap.FromFile(Pfad & "/Bilder/" & Bildname & ".jpg")
+                    Spielfiguren(4) = (Bitmap.FromFile(Pfad & "/Bilder/_" & Bildname & ".jpg"))
                 Case 2
                     If Eigene_Wahl = False Then
                         Bildname = Spielerliste(2, 0)
@@ -461,8 +461,8 @@ Partial Public Class Rechenblatt_Prisma
                             Bildname = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "\Bilder\" & Bildname & ".jpg")
-                    Spielfiguren(5) = (Bitmap.FromFile(Pfad & "\Bilder\_" & Bildname & ".jpg"))
+                    Spielfiguren(2) = Bitmap.FromFile(Pfad & "/Bilder/" & Bildname & ".jpg")
+                    Spielfiguren(5) = (Bitmap.FromFile(Pfad & "/Bilder/_" & Bildname & ".jpg"))
                 Case 3
                     If Eigene_Wahl = False Then
                         Bildname = Spielerliste(3, 0)
@@ -473,8 +473,8 @@ Partial Public Class Rechenblatt_Prisma
                             Bildname = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "\Bilder\" & Bildname & ".jpg")
-                    Spielfiguren(6) = (Bitmap.FromFile(Pfad & "\Bilder\_" & Bildname & ".jpg"))
+                    Spielfiguren(3) = Bitmap.FromFile(Pfad & "/Bilder/" & Bildname & ".jpg")
+                    Spielfiguren(6) = (Bitmap.FromFile(Pfad & "/Bilder/_" & Bildname & ".jpg"))
             End Select
         Next
     End Sub
