@@ -71,4 +71,29 @@ Friend Module Ui
         Eintrag.PerformClick()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' Runs a step that opens a modal window (MessageBox, dialog), closes that window with the given
+    ''' result as soon as it is shown, and hands back its message (or title).
+    ''' </summary>
+    Friend Function Modal(Schritt As Action, Optional Ergebnis As DialogResult = DialogResult.OK) As String
+        Dim Vorher = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim Meldung As String = Nothing
+        Using Uhr As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler Uhr.Tick, Sub()
+                                     For Each Fenster As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If Fenster.Visible AndAlso Not Vorher.Contains(Fenster) Then
+                                             Dim Feld = Fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                             Meldung = If(Feld Is Nothing, Fenster.Text, CStr(Feld.GetValue(Fenster)))
+                                             Fenster.DialogResult = Ergebnis
+                                             Fenster.Close()
+                                         End If
+                                     Next
+                                 End Sub
+            Uhr.Start()
+            Schritt()
+            Uhr.Stop()
+        End Using
+        Return Meldung
+    End Function
 End Module
