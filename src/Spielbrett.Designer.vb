@@ -54,6 +54,7 @@ Partial Class Spielbrett
         'pb_Figur_1
         '
         Me.pb_Figur_1.BackColor = System.Drawing.Color.Transparent
+        Me.pb_Figur_1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pb_Figur_1.Location = New System.Drawing.Point(2, 24)
         Me.pb_Figur_1.Name = "pb_Figur_1"
         Me.pb_Figur_1.Size = New System.Drawing.Size(34, 34)
@@ -64,6 +65,7 @@ Partial Class Spielbrett
         'pb_Figur_2
         '
         Me.pb_Figur_2.BackColor = System.Drawing.Color.Transparent
+        Me.pb_Figur_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pb_Figur_2.Location = New System.Drawing.Point(44, 24)
         Me.pb_Figur_2.Name = "pb_Figur_2"
         Me.pb_Figur_2.Size = New System.Drawing.Size(34, 34)
@@ -74,6 +76,7 @@ Partial Class Spielbrett
         'pb_Figur_3
         '
         Me.pb_Figur_3.BackColor = System.Drawing.Color.Transparent
+        Me.pb_Figur_3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pb_Figur_3.Location = New System.Drawing.Point(23, 44)
         Me.pb_Figur_3.Name = "pb_Figur_3"
         Me.pb_Figur_3.Size = New System.Drawing.Size(34, 34)

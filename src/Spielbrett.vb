@@ -115,7 +115,7 @@ Public Class Spielbrett
             bn_Aufgabe.Enabled = True
             Anzeigen(Spielerliste(S_Zaehler, 0) & ", Ereignisfeld! Klicke auf 'Aufgabe': richtig gelöst geht es vorwärts, falsch zurück.")
         Else
-            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " zieht " & Wurf & " Felder vor.")
+            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " würfelt eine " & Wurf & " und zieht vor.")
         End If
     End Sub
 
@@ -129,10 +129,10 @@ Public Class Spielbrett
         Ereignis_gewesen = False : Aufgabe = ""
         If Aufgabe_richtig Then
             If Ziehen(Wurf) Then Exit Sub
-            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " darf " & Wurf & " Felder vor.")
+            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " würfelt eine " & Wurf & " und darf vor.")
         Else
             Ziehen(-Wurf)
-            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " muss " & Wurf & " Felder zurück.")
+            Naechster_Spieler(Spielerliste(S_Zaehler, 0) & " würfelt eine " & Wurf & " und muss zurück.")
         End If
     End Sub
 
