@@ -19,7 +19,7 @@ Public Class Spielbrett
     Dim S_Zaehler As Short
     Dim Fragen(3) As Short
     Dim Wurf As Short
-    Dim Rechenblatt_gestartet, Spielende As Boolean
+    Dim Rechenblatt_gestartet As Boolean
     Dim RND As New Random(Now.Millisecond)
 
     Private Sub Spielbrett_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -41,11 +41,11 @@ Public Class Spielbrett
     End Sub
 
     ''' <summary>
-    ''' The sheets hold at most 3 players, so more are not taken over. Slots 1 to 3 of the pictures
+    ''' The board game has 2 or 3 players; the sheets hold no more. Slots 1 to 3 of the pictures
     ''' are the tokens, slots 4 to 6 the pictures of the current player.
     ''' </summary>
     Private Sub Spieler_uebernehmen(ByVal Anzahl As Integer, ByVal Liste(,) As String, ByVal Bilder() As Bitmap)
-        AZ_Spieler = Math.Min(Anzahl, 3)
+        AZ_Spieler = Anzahl
         For i As Short = 1 To 3
             Spielerliste(i, 0) = Liste(i, 0) : Spielerliste(i, 1) = Liste(i, 1)
             Figuren(i) = Bilder(i) : Figuren(i + 3) = Bilder(i + 3)
@@ -143,7 +143,6 @@ Public Class Spielbrett
     Private Function Ziehen(ByVal Felder As Short) As Boolean
         Position(S_Zaehler) = Math.Max(0, Math.Min(Anzahl_Felder, Position(S_Zaehler) + Felder))
         If Position(S_Zaehler) < Anzahl_Felder Then Return False
-        Spielende = True
         bn_Aufgabe.Enabled = False : bn_Wuerfeln.Enabled = False : bn_Auswertung.Visible = True
         Anzeigen(Spielerliste(S_Zaehler, 0) & " hat das Ziel erreicht und gewinnt! Klicke auf 'Auswertung'!")
         Return True
