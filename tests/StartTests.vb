@@ -2,6 +2,7 @@ Public Class StartTests
     <Fact>
     Public Sub Startfenster_laeuft_an_und_gibt_das_Menue_frei()
         Run(Sub()
+                F.Form_Start = Nothing ' a fresh start window, whichever test ran before
                 Dim S = F.Form_Start
                 S.Show()
                 Assert.False(S.MenuStrip1.Enabled)
