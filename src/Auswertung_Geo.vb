@@ -205,6 +205,9 @@ Public Class Auswertung_Geo
                 End If
 
         End Select
+        ' Satz_5 keeps the area prefix, because Auswertung_anzeigen replaces Satz_1 by each
+        ' player's greeting.
+        Satz_5 = Satz_1
 
         ' A worksheet waits for its title first, and the menu stays disabled until
         ' bn_Titel_Arbeitsblatt is clicked.
@@ -271,8 +274,7 @@ Public Class Auswertung_Geo
             ' This gives a default file name like "<Name>, <dd>_<Monat>, <HH>_<mm> Uhr". The
             ' time's colon is left out because a Windows file name cannot contain one.
             Dateiname = Spielerliste(S_Zaehler, 0) & ", " & Tag.Substring(3, 2) & "_" & Monat_Name & ", " & Uhrzeit.Substring(0, 2) & "_" & Uhrzeit.Substring(3, 2) & " Uhr"
-            ' Satz_2 must be built before Satz_1 is replaced by the greeting below.
-            Satz_2 = "im Bereich " & Satz_1 & Uebungsart & ", hast du "
+            Satz_2 = "im Bereich " & Satz_5 & Uebungsart & ", hast du "
 
             'Satz 1: Anrede des Spielers:
             Satz_1 = Anrede & Spielerliste(S_Zaehler, 0) & "," & vbCr
