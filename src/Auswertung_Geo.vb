@@ -1102,7 +1102,8 @@ Public Class Auswertung_Geo
     End Sub
 
     Sub Knoepfe_sichtbar()
-        bn_Abbrechen.Enabled = True : bn_Weiter.Enabled = True
+        ' Weiter only comes back while players remain, as in Auswertung_anzeigen.
+        bn_Abbrechen.Enabled = True : bn_Weiter.Enabled = S_Zaehler < AZ_Spieler
         bn_Neues_Spiel.Enabled = True
     End Sub
     Sub Knoepfe_weg()
