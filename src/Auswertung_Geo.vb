@@ -1152,7 +1152,11 @@ Public Class Auswertung_Geo
     End Sub
 
     Private Sub Vorschau()
+        ' Mono's preview leaves its own PrintController on PD_Drucken, so a later Print would only
+        ' render another preview; the document gets its controller back.
+        Dim Steuerung As PrintController = PD_Drucken.PrintController
         PD_Vorschau.ShowDialog()
+        PD_Drucken.PrintController = Steuerung
     End Sub
     Function TeilaufgabenKette() As String
         'Gewählte Teilaufgaben zu einer Kette zusammensetzen:
