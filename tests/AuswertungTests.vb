@@ -89,10 +89,10 @@ Public Class AuswertungTests
         Dim Ordner = Out.Replace("${HOME}", Heim).Replace("${USER}", Environment.UserName)
         Dim Alt = If(IO.Directory.Exists(Ordner), IO.Directory.GetFiles(Ordner, "*.pdf"), {})
         Modal(Schritt, DialogResult.OK)
-        Dim Text As String = ""
+        Dim Text As String = "", Neu As String = Nothing
         Dim Fertig = Warten(Function()
                                 If Not IO.Directory.Exists(Ordner) Then Return False
-                                Dim Neu = IO.Directory.GetFiles(Ordner, "*.pdf").Except(Alt).FirstOrDefault()
+                                Neu = IO.Directory.GetFiles(Ordner, "*.pdf").Except(Alt).FirstOrDefault()
                                 If Neu Is Nothing Then Return False
                                 Dim P = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Neu & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
                                 Text = P.StandardOutput.ReadToEnd()
@@ -100,6 +100,7 @@ Public Class AuswertungTests
                                 Return P.ExitCode = 0 AndAlso Text.Trim() <> ""
                             End Function, 30000)
         Assert.True(Fertig, "kein PDF in " & Ordner & " (läuft stubs/drucker.sh?)")
+        IO.File.Delete(Neu)
         Return Text
     End Function
 
