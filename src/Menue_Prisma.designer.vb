@@ -419,7 +419,7 @@ Partial Class Menue_Prisma
         '
         Me.nd_Zaehler.Font = New System.Drawing.Font("Comic Sans MS", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nd_Zaehler.Location = New System.Drawing.Point(212, 24)
-        Me.nd_Zaehler.Maximum = New Decimal(New Integer() {5, 0, 0, 0})
+        Me.nd_Zaehler.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.nd_Zaehler.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nd_Zaehler.Name = "nd_Zaehler"
         Me.nd_Zaehler.Size = New System.Drawing.Size(49, 26)
