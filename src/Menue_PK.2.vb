@@ -108,6 +108,7 @@ Partial Public Class Menue_PK
     End Sub
 
     Private Sub Grundeinstellungen_1_ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Grundeinstellungen_1_ToolStripMenuItem.Click
+        Grundeinstellungen()
     End Sub
 
     Sub Grundeinstellungen()                     'Grundeinstellungen ohne Menü
