@@ -202,7 +202,7 @@ Partial Public Class Menue_PK
         Else
             gb_Brettspiel.Enabled = False
             TestenToolStripMenuItem.Enabled = True
-            Grundeinstellungen_1_ToolStripMenuItem.Enabled = True
+            AufgabenDruckenToolStripMenuItem.Enabled = True
         End If
         ' Disabling the confirm button stops the same selection from being confirmed twice.
         bn_Spielerzahl_Bild.Enabled = False
