@@ -481,7 +481,7 @@ Partial Public Class Rechenblatt_PK
                 lb_Prof3.ForeColor = Color.Yellow
                 lb_Prof1.ForeColor = Color.Gray
                 lb_Prof2.ForeColor = Color.Gray
-                pb_Anzeige_Sp.Image = Spielfiguren(5)
+                pb_Anzeige_Sp.Image = Spielfiguren(6)
 
         End Select
 
