@@ -80,8 +80,6 @@ Partial Public Class Rechenblatt_PK
         ' figure names. The implicit conversion to Short fails on non-numeric text.
         Ende = Auswahl(0)
 
-        pb_Anzeige_Sp.Image = Spielfiguren(4)
-
         lb_Prof1.Text = ""
         lb_Prof2.Text = ""
         lb_Prof3.Text = ""
@@ -102,6 +100,7 @@ Partial Public Class Rechenblatt_PK
             Next
         Next
         Spielfiguren_laden()
+        pb_Anzeige_Sp.Image = Spielfiguren(4)
 
         ' A nonzero Spieler entry marks a player still in the game. Slots above AZ_Spieler are
         ' left unset.
