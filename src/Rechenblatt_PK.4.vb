@@ -424,13 +424,12 @@ Partial Public Class Rechenblatt_PK
         Werte(Lv0) = 0
         Werte(Lv1) = 0
         Werte(Zaehlerv) = 0
-        If Zaehlerv = 8 Then
-            vertauschen_3()
-        End If
-
         Bezeichnungs_Bausteine(0) = Bezeichnungen(Lv0)
         Bezeichnungs_Bausteine(1) = Bezeichnungen(Lv1)
         Bezeichnungs_Bausteine(2) = Bezeichnungen(Zaehlerv)
+        If Zaehlerv = 8 Then
+            vertauschen_3()
+        End If
 
         ' die gesuchten Werte werden sortiert
         Zaehlerv = 0

@@ -73,6 +73,8 @@ Partial Public Class Rechenblatt_PK
         ' unknowns.
         Werte(anz_geg) = 0
         Werte(Ausgabefeld_geg) = 0
+        Aufgabe(1) = Bezeichnungen(anz_geg)
+        Aufgabe(2) = Bezeichnungen(Ausgabefeld_geg)
         ' The rotations run after the zeroing, so the zeros move with their entries and the givens
         ' stay excluded. They change only the order in which the unknowns are listed.
         Select Case Ausgabefeld_geg
@@ -85,8 +87,6 @@ Partial Public Class Rechenblatt_PK
                     Vertauschen_1()
                 End If
         End Select
-        Aufgabe(1) = Bezeichnungen(anz_geg)
-        Aufgabe(2) = Bezeichnungen(Ausgabefeld_geg)
         Loesungsnr = 1
         For i = 1 To 9
             If Werte(i) > 0 Then
