@@ -31,7 +31,7 @@ Partial Public Class Rechenblatt_PK
             Case 2
                 lb_pi.Text = "p = 3,14"
             Case 3
-                lb_pi.Text = "p = 3,145..."
+                lb_pi.Text = "p = 3,141..."
         End Select
         For i As Short = 1 To 10
             Bilder(i) = Menue_PK.Bilder(i)

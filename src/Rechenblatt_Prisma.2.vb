@@ -20,7 +20,7 @@ Partial Public Class Rechenblatt_Prisma
             Case 2
                 lb_pi.Text = "p = 3,14"
             Case 3
-                lb_pi.Text = "p = 3,145..."
+                lb_pi.Text = "p = 3,141..."
         End Select
 
         ' Auswahl übergeben
