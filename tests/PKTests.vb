@@ -3,7 +3,6 @@ Imports WindowsApplication1
 
 ''' <summary>The pyramid and cone trainer (PK), every job from the start window, and its slips.</summary>
 Public Class PKTests
-    Implements IClassFixture(Of Startfenster_frisch)
     Private Shared Function Oeffnen() As Menue_PK
         Klick(Startfenster().Pyramide_ToolStripMenuItem)
         Dim M = F.Menue_PK

@@ -108,20 +108,8 @@ Friend Module Geo
     End Sub
 End Module
 
-''' <summary>
-''' After a class of these tests the start window is closed, so that the next test finds it as the
-''' program starts it (the start test waits for its title animation).
-''' </summary>
-Public Class Startfenster_frisch
-    Implements IDisposable
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Run(Sub() F.Form_Start.Close())
-    End Sub
-End Class
-
 ''' <summary>The prism trainer, every job from the start window.</summary>
 Public Class PrismaTests
-    Implements IClassFixture(Of Startfenster_frisch)
     Private Shared Function Oeffnen() As Menue_Prisma
         Klick(Startfenster().Prisma_ToolStripMenuItem)
         Dim M = F.Menue_Prisma
