@@ -66,6 +66,7 @@ Partial Public Class Menue_Einheiten
         Anzahl_Aufgaben = 10
         Aufgabenzahl = 10
         nd_Aufgabenzahl.Value = 10
+        lb_AZahl.Text = "Aufgabenzahl: 10"
         ' With worksheet printing on, the board game and test mode stay disabled as printing set
         ' them.
         If Arbeitsblatt_drucken = False Then

@@ -45,6 +45,7 @@ Partial Public Class Menue_MDV
         Anzahl_Aufgaben = 10
         Aufgabenzahl = 10
         nd_Aufgabenzahl.Value = 10
+        lb_AZahl.Text = "Aufgabenzahl: 10"
         ' While worksheet printing is on, the board game and test menu stay locked; resetting them
         ' here would undo the locks set in AufgabenDruckenToolStripMenuItem1_Click.
         If Not Arbeitsblatt_drucken Then
