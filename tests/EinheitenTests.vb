@@ -104,36 +104,36 @@ Public Class EinheitenTests
             End Sub)
     End Sub
 
+    ''' <summary>All rows of the sheet's five tables as (from, factor, to): 1 from = factor to.</summary>
+    Private Shared Function Tabellen(R As Rechenblatt_Einheiten) As List(Of Tuple(Of String, String, String))
+        Dim Liste As New List(Of Tuple(Of String, String, String))
+        For Each Name In {"Einheiten_Laenge", "Einheiten_Flaeche", "Einheiten_Raum", "Einheiten_Masse", "Einheiten_Zeit"}
+            Dim T = CType(Feld(R, Name), String(,))
+            For g = 1 To T.GetUpperBound(0)
+                For k = 1 To 4
+                    Liste.Add(Tuple.Create(T(g, 0), T(g, k), T(g, k + 4)))
+                Next
+            Next
+        Next
+        Return Liste
+    End Function
+
     <Fact>
     Public Sub Umrechnungstabellen_stimmen()
         Run(Sub()
                 Dim M = Menue_oeffnen()
                 Klick(M.pb_w_2) : Klick(M.bn_Spielerzahl_Bild) : Klick(M.bn_Grundeinstellungen_OK)
                 Dim R = Starten(M, M.CheckBox1)
-                Dim Faktor = Function(Von As String, Nach As String) As Double
-                                 For Each Name In {"Einheiten_Laenge", "Einheiten_Flaeche", "Einheiten_Raum", "Einheiten_Masse", "Einheiten_Zeit"}
-                                     Dim T = CType(Feld(R, Name), String(,))
-                                     For g = 1 To T.GetUpperBound(0)
-                                         For k = 1 To 4
-                                             If T(g, 0) = Von And T(g, k + 4) = Nach Then Return CDbl(T(g, k))
-                                         Next
-                                     Next
-                                 Next
-                                 Return Double.NaN
-                             End Function
-                Assert.Equal(1000, Faktor("km", "m"))
-                Assert.Equal(100, Faktor("ha", "a"))
-                Assert.Equal(60, Faktor("h", "min"))
-                Assert.Equal(1000, Faktor("m³", "l"))
-                Assert.Equal(20, Faktor("t", "Ztr"))
-                For Each Name In {"Einheiten_Laenge", "Einheiten_Flaeche", "Einheiten_Raum", "Einheiten_Masse", "Einheiten_Zeit"}
-                    Dim T = CType(Feld(R, Name), String(,))
-                    For g = 1 To T.GetUpperBound(0)
-                        For k = 1 To 4
-                            Dim Soll = SI(T(g, 0)) / SI(T(g, k + 4))
-                            Assert.True(Math.Abs(CDbl(T(g, k)) / Soll - 1) < 0.000000001, "1 " & T(g, 0) & " = " & T(g, k) & " " & T(g, k + 4))
-                        Next
-                    Next
+                Dim Zeilen = Tabellen(R)
+                Dim Faktor = Function(Von As String, Nach As String) CDbl(Zeilen.First(Function(z) z.Item1 = Von And z.Item3 = Nach).Item2)
+                Assert.Equal(1000.0, Faktor("km", "m"))
+                Assert.Equal(100.0, Faktor("ha", "a"))
+                Assert.Equal(60.0, Faktor("h", "min"))
+                Assert.Equal(1000.0, Faktor("m³", "l"))
+                Assert.Equal(20.0, Faktor("t", "Ztr"))
+                Assert.Equal(29 * 4, Zeilen.Count)                 ' 29 Einheiten, je 4 Umrechnungen
+                For Each z In Zeilen
+                    Assert.True(Math.Abs(CDbl(z.Item2) * SI(z.Item3) / SI(z.Item1) - 1) < 0.000000001, "1 " & z.Item1 & " = " & z.Item2 & " " & z.Item3)
                 Next
                 Klick(R.bn_Ende) : R.rb_ja.Checked = True : Klick(R.bn_Schluss)
                 Klick(M.Ende_ToolStripMenuItem)
