@@ -15,7 +15,7 @@ Public Class Hilfe_Einheiten
 
     Private Sub Hilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Read at every Load, so Menue_Einheiten must set these first. Pfad has no trailing
-        ' backslash, e.g. "D:\Mathe" gives "D:\Mathe/Bilder/Hilfe_Laenge.jpg".
+        ' separator, e.g. "/home/mathe" gives "/home/mathe/Bilder/Hilfe_Laenge.jpg".
         Pfad = Menue_Einheiten.Pfad
         Kennzahl = Menue_Einheiten.Kennzahl
         Musik = Menue_Einheiten.Musik

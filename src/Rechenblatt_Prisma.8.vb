@@ -353,7 +353,7 @@ Partial Public Class Rechenblatt_Prisma
     End Sub
 
     Sub richtig()
-        ' Column 0 is appended to Pfad as is and must carry its own leading backslash; column 1
+        ' Column 0 is appended to Pfad as is and must carry its own leading "/"; column 1
         ' becomes Soundzeit in milliseconds. Nr here is the class-level field, not the loop
         ' variable of Kommentare_laden.
         Pfadname = Sound_und_Laenge(Nr + 1, 0)
