@@ -106,22 +106,7 @@ Public Class AuswertungTests
 
     ''' <summary>Runs a step that opens the save dialog, hands back the file name it proposes and cancels it.</summary>
     Private Function Vorgeschlagener_Name(Schritt As Action) As String
-        Dim Vorher = Application.OpenForms.Cast(Of Form)().ToList()
-        Dim Name As String = Nothing
-        Using Uhr As New Windows.Forms.Timer With {.Interval = 50}
-            AddHandler Uhr.Tick, Sub()
-                                     For Each Fenster As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                         If Fenster.Visible AndAlso Not Vorher.Contains(Fenster) Then
-                                             Name = Fenster.Controls.OfType(Of ComboBox)().Select(Function(c) c.Text).FirstOrDefault(Function(t) t.EndsWith(".txt"))
-                                             Fenster.DialogResult = DialogResult.Cancel
-                                             Fenster.Close()
-                                         End If
-                                     Next
-                                 End Sub
-            Uhr.Start()
-            Schritt()
-        End Using
-        Return Name
+        Return Modal(Schritt, DialogResult.Cancel, Function(Fenster) Fenster.Controls.OfType(Of ComboBox)().Select(Function(c) c.Text).FirstOrDefault(Function(t) t.EndsWith(".txt")))
     End Function
 
     <Theory>

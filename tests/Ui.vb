@@ -74,9 +74,9 @@ Friend Module Ui
 
     ''' <summary>
     ''' Runs a step that opens a modal window (MessageBox, dialog), closes that window with the given
-    ''' result as soon as it is shown, and hands back its message (or title).
+    ''' result as soon as it is shown, and hands back its message (or title, or what Lesen reads).
     ''' </summary>
-    Friend Function Modal(Schritt As Action, Optional Ergebnis As DialogResult = DialogResult.OK) As String
+    Friend Function Modal(Schritt As Action, Optional Ergebnis As DialogResult = DialogResult.OK, Optional Lesen As Func(Of Form, String) = Nothing) As String
         Dim Vorher = Application.OpenForms.Cast(Of Form)().ToList()
         Dim Meldung As String = Nothing
         Using Uhr As New Windows.Forms.Timer With {.Interval = 50}
@@ -84,7 +84,7 @@ Friend Module Ui
                                      For Each Fenster As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                          If Fenster.Visible AndAlso Not Vorher.Contains(Fenster) Then
                                              Dim Feld = Fenster.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                             Meldung = If(Feld Is Nothing, Fenster.Text, CStr(Feld.GetValue(Fenster)))
+                                             Meldung = If(Lesen IsNot Nothing, Lesen(Fenster), If(Feld Is Nothing, Fenster.Text, CStr(Feld.GetValue(Fenster))))
                                              Fenster.DialogResult = Ergebnis
                                              Fenster.Close()
                                          End If
