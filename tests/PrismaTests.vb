@@ -582,6 +582,8 @@ Public Class PrismaTests
                 Assert.True(Warten(Function() Not B.Timer1.Enabled And B.pb_Hinweis.Image Is Nothing), "das Gesicht hört nicht auf")
                 Antworten(B, B.bn_Loesung, -1)                      ' "falsch" speaks again
                 Assert.True(B.Timer1.Enabled)
+                Antworten(B, B.bn_Loesung, Loesungen(B, F.Menue_Prisma.pi)(0))  ' a right step waits for its sound, then goes on
+                Assert.StartsWith("Richtig! Berechne bitte", B.lb_Aufforderung.Text)
                 Klick(B.bn_Sprache)
                 Assert.True(B.bn_Sprache.Text = "Sprache ein" And Not M.Musik)
                 Klick(B.bn_Sprache)
