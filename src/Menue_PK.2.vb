@@ -46,6 +46,7 @@ Partial Public Class Menue_PK
         Anzahl_Aufgaben = 10
         Aufgabenzahl = Anzahl_Aufgaben   'damit Anzahl_Aufgaben nicht überschrieben wird bei Vergrößerung durch Wiederholung
         nd_Aufgabenzahl.Value = 10
+        lb_AZahl.Text = "Aufgabenzahl: 10"
         ' While a worksheet is being printed, the board game and menu settings are left as they
         ' are.
         If Not Arbeitsblatt_drucken Then    'Arbeitsblatt_drucken besitzt selbst Einstellungen 

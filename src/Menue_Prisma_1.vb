@@ -52,6 +52,7 @@ Partial Public Class Menue_Prisma
         Anzahl_Aufgaben = 10
         Aufgabenzahl = Anzahl_Aufgaben
         nd_Aufgabenzahl.Value = 10
+        lb_AZahl.Text = "Aufgabenzahl: 10"
         ' While worksheet printing is on, the board game and the test and print menu items are
         ' left as the print mode set them.
         If Not Arbeitsblatt_drucken Then

@@ -203,6 +203,7 @@ Public Class PKTests
                 Klick(M.bn_Abbruch_Einst)
                 Assert.False(M.Zufallswahl Or M.Schwierigkeitsgrad Or M.Brettspiel Or M.Musik)
                 Assert.True(M.Aufgaben_wiederholen And M.pi = 3 And M.Anzahl_Aufgaben = 10)
+                Assert.Equal("Aufgabenzahl: 10", M.lb_AZahl.Text)
                 Assert.True(M.TestenToolStripMenuItem.Enabled And M.AufgabenDruckenToolStripMenuItem.Enabled)
                 Menue(M.EinstellungenToolStripMenuItem1, M.GrundeinstellungenToolStripMenuItem)
                 Assert.True(M.gb_Grundeinstellungen.Visible)
