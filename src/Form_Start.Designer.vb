@@ -148,7 +148,7 @@ Partial Class Form_Start
         '
         'lb_Info1
         '
-        Me.lb_Info1.AutoSize = True
+        Me.lb_Info1.AutoSize = False
         Me.lb_Info1.BackColor = System.Drawing.Color.White
         Me.lb_Info1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lb_Info1.Font = New System.Drawing.Font("Comic Sans MS", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

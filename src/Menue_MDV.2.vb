@@ -540,7 +540,7 @@ Partial Public Class Menue_MDV
         Me.lb_LoesungsV.Text = "Lösungsversuche: 3 "
         Me.lb_LoesungsV.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'lb_Info1
-        Me.lb_Info1.AutoSize = True
+        Me.lb_Info1.AutoSize = False
         Me.lb_Info1.BackColor = System.Drawing.Color.White
         Me.lb_Info1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lb_Info1.Font = New System.Drawing.Font("Comic Sans MS", 7.8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -638,7 +638,7 @@ Partial Public Class Menue_MDV
         Me.lb_schwierig.Text = "Schwierigkeitsgrad: leicht"
         Me.lb_schwierig.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'lb_Info2
-        Me.lb_Info2.AutoSize = True
+        Me.lb_Info2.AutoSize = False
         Me.lb_Info2.BackColor = System.Drawing.Color.White
         Me.lb_Info2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lb_Info2.ForeColor = System.Drawing.Color.Black
