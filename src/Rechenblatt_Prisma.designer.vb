@@ -275,6 +275,7 @@ Partial Class Rechenblatt_Prisma
         Me.lb_Aufgabe.TabIndex = 32
         Me.lb_Aufgabe.Text = "a = 10 cm; b = 13 cm; c = 15 cm; h = 8 cm"
         Me.lb_Aufgabe.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lb_Aufgabe.UseCompatibleTextRendering = True
         Me.lb_Aufgabe.Visible = False
         '
         'bn_Hilfe
