@@ -56,31 +56,34 @@ Public Class Spielbrett
 
     Private Sub bn_Aufgabe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Aufgabe.Click
         ' The sheet poses one task for the current player. Its first Show runs its Load, which
-        ' poses the task; later turns restart its task counter. At the end of the turn the sheet
-        ' calls Fragen_beantwortet or vor_oder_zurueck, hides itself and shows the board again.
+        ' poses the task; later turns set its task counter to the player's next task number, so
+        ' the task goes into that player's own Druck entry with its own number. The turn still
+        ' holds this one task: the tasks before it count as done for the sheet's check whether
+        ' every task of the turn was solved. At the end of the turn the sheet calls
+        ' Fragen_beantwortet or vor_oder_zurueck, hides itself and shows the board again.
         Select Case Kennung
             Case 1
                 With Rechenblatt_Einheiten
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = 1 : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 4
                 With Rechenblatt_Prisma
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = 1 : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 5
                 With Rechenblatt_PK
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = 1 : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 6
                 With Rechenblatt_MDV
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = 1 : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
                     .Show()
                 End With
         End Select
@@ -197,9 +200,9 @@ Public Class Spielbrett
     End Sub
 
     Private Sub bn_Auswertung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Auswertung.Click
-        ' Spiel_vorbei hands the sheet's print lines to the menu. The solved tasks of all turns
-        ' (geloest_save) and the tasks posed are handed on here, then the sheet opens the
-        ' evaluation as its own 'Auswertung' button does.
+        ' Spiel_vorbei hands the sheet's print lines to the menu, up to the most tasks a player
+        ' was set. The solved tasks of all turns (geloest_save) and the tasks posed are handed
+        ' on here, then the sheet opens the evaluation as its own 'Auswertung' button does.
         Dim Aufgabenzahl As Short = 0
         For i As Short = 1 To AZ_Spieler
             Aufgabenzahl = Math.Max(Aufgabenzahl, Fragen(i))
@@ -208,21 +211,25 @@ Public Class Spielbrett
         Next
         Select Case Kennung
             Case 1
+                Rechenblatt_Einheiten.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Einheiten.Spiel_vorbei()
                 Geloeste_uebergeben(Menue_Einheiten.geloest, Rechenblatt_Einheiten.geloest_save)
                 Menue_Einheiten.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Einheiten.Zur_Auswertung()
             Case 4
+                Rechenblatt_Prisma.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Prisma.Spiel_vorbei()
                 Geloeste_uebergeben(Menue_Prisma.geloest, Rechenblatt_Prisma.geloest_save)
                 Menue_Prisma.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Prisma.Zur_Auswertung()
             Case 5
+                Rechenblatt_PK.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_PK.Spiel_vorbei()
                 Geloeste_uebergeben(Menue_PK.geloest, Rechenblatt_PK.geloest_save)
                 Menue_PK.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_PK.Zur_Auswertung()
             Case 6
+                Rechenblatt_MDV.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_MDV.Spiel_vorbei()
                 Geloeste_uebergeben(Menue_MDV.geloest, Rechenblatt_MDV.geloest_save)
                 Menue_MDV.Anzahl_Aufgaben = Aufgabenzahl
