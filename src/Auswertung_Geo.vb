@@ -16,6 +16,7 @@ Public Class Auswertung_Geo
     Dim Spielerliste(6, 1) As String
     Dim Anzahl_Aufgaben, Wertungsgrenze As Short
     Dim Zeitgrenze As Boolean
+    Dim Brettspiel As Boolean
     Dim Auswahl_Dichte(5) As String
     Dim Zeit As Long
     Dim Auswahl_Trigo(5) As String
@@ -94,6 +95,7 @@ Public Class Auswertung_Geo
                 Arbeitsblatt_drucken = Menue_Einheiten.Arbeitsblatt_drucken : Musik = Menue_Einheiten.Musik : AZ_Spieler = Menue_Einheiten.AZ_Spieler : Anzahl_Aufgaben = Menue_Einheiten.Anzahl_Aufgaben
                 Zeitgrenze = Menue_Einheiten.Zeitgrenze : Zeit = Menue_Einheiten.Zeit : Schwierigkeitsgrad = Menue_Einheiten.Schwierigkeitsgrad
                 Anfang = Menue_Einheiten.Anfang : Grenze = Menue_Einheiten.moegl_Aufgaben_Minute
+                Brettspiel = Menue_Einheiten.Brettspiel
                 Seitenzahl = 1
                 For i As Short = 1 To 3
                     bearbeitet(i) = Menue_Einheiten.bearbeitet(i) : geloest(i) = Menue_Einheiten.geloest(i)
@@ -124,6 +126,7 @@ Public Class Auswertung_Geo
                 Musik = Menue_Prisma.Musik : AZ_Spieler = Menue_Prisma.AZ_Spieler : Anzahl_Aufgaben = Menue_Prisma.Anzahl_Aufgaben
                 Zeitgrenze = Menue_Prisma.Zeitgrenze : Zeit = Menue_Prisma.Zeit
                 Schwierigkeitsgrad = Menue_Prisma.Schwierigkeitsgrad : Anfang = Menue_Prisma.Anfang : Grenze = Menue_Prisma.moegl_Aufgaben_Minute
+                Brettspiel = Menue_Prisma.Brettspiel
                 For i As Short = 1 To 3
                     bearbeitet(i) = Menue_Prisma.bearbeitet(i) : geloest(i) = Menue_Prisma.geloest(i)
                     For j As Short = 1 To 100
@@ -153,6 +156,7 @@ Public Class Auswertung_Geo
                 Anzahl_Aufgaben = Menue_PK.Anzahl_Aufgaben
                 Zeitgrenze = Menue_PK.Zeitgrenze : Zeit = Menue_PK.Zeit : Schwierigkeitsgrad = Menue_PK.Schwierigkeitsgrad
                 Anfang = Menue_PK.Anfang : Grenze = Menue_PK.moegl_Aufgaben_Minute
+                Brettspiel = Menue_PK.Brettspiel
                 For i As Short = 1 To 3
                     bearbeitet(i) = Menue_PK.bearbeitet(i) : geloest(i) = Menue_PK.geloest(i)
                     For j As Short = 1 To 100
@@ -184,6 +188,7 @@ Public Class Auswertung_Geo
                 Schwierigkeitsgrad = Menue_MDV.Schwierigkeitsgrad
                 Grenze = Menue_MDV.moegl_Aufgaben_Minute
                 Anfang = Menue_MDV.Anfang
+                Brettspiel = Menue_MDV.Brettspiel
                 For i As Short = 1 To 3
                     geloest(i) = Menue_MDV.geloest(i) : bearbeitet(i) = Menue_MDV.bearbeitet(i)
                     For j As Short = 1 To 100
@@ -241,6 +246,9 @@ Public Class Auswertung_Geo
     Public Sub Auswertung_anzeigen()
         Einzeluebung = " "
         Druckzeile = 1
+        ' After a board game the players were set different numbers of tasks. Each player's
+        ' sentence, grade, printout and file count that player's own tasks, handed on as bearbeitet.
+        If Brettspiel Then Anzahl_Aufgaben = bearbeitet(S_Zaehler)
         If Spielerliste(S_Zaehler, 1) = "m" Then
             Anrede = "Lieber "
         Else

@@ -201,8 +201,9 @@ Public Class Spielbrett
 
     Private Sub bn_Auswertung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Auswertung.Click
         ' Spiel_vorbei hands the sheet's print lines to the menu, up to the most tasks a player
-        ' was set. The solved tasks of all turns (geloest_save) and the tasks posed are handed
-        ' on here, then the sheet opens the evaluation as its own 'Auswertung' button does.
+        ' was set. The solved tasks of all turns (geloest_save) and each player's tasks posed
+        ' (as bearbeitet, which the evaluation reads after a board game) are handed on here,
+        ' then the sheet opens the evaluation as its own 'Auswertung' button does.
         Dim Aufgabenzahl As Short = 0
         For i As Short = 1 To AZ_Spieler
             Aufgabenzahl = Math.Max(Aufgabenzahl, Fragen(i))
@@ -213,34 +214,34 @@ Public Class Spielbrett
             Case 1
                 Rechenblatt_Einheiten.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Einheiten.Spiel_vorbei()
-                Geloeste_uebergeben(Menue_Einheiten.geloest, Rechenblatt_Einheiten.geloest_save)
+                Geloeste_uebergeben(Menue_Einheiten.geloest, Rechenblatt_Einheiten.geloest_save, Menue_Einheiten.bearbeitet)
                 Menue_Einheiten.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Einheiten.Zur_Auswertung()
             Case 4
                 Rechenblatt_Prisma.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Prisma.Spiel_vorbei()
-                Geloeste_uebergeben(Menue_Prisma.geloest, Rechenblatt_Prisma.geloest_save)
+                Geloeste_uebergeben(Menue_Prisma.geloest, Rechenblatt_Prisma.geloest_save, Menue_Prisma.bearbeitet)
                 Menue_Prisma.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_Prisma.Zur_Auswertung()
             Case 5
                 Rechenblatt_PK.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_PK.Spiel_vorbei()
-                Geloeste_uebergeben(Menue_PK.geloest, Rechenblatt_PK.geloest_save)
+                Geloeste_uebergeben(Menue_PK.geloest, Rechenblatt_PK.geloest_save, Menue_PK.bearbeitet)
                 Menue_PK.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_PK.Zur_Auswertung()
             Case 6
                 Rechenblatt_MDV.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_MDV.Spiel_vorbei()
-                Geloeste_uebergeben(Menue_MDV.geloest, Rechenblatt_MDV.geloest_save)
+                Geloeste_uebergeben(Menue_MDV.geloest, Rechenblatt_MDV.geloest_save, Menue_MDV.bearbeitet)
                 Menue_MDV.Anzahl_Aufgaben = Aufgabenzahl
                 Rechenblatt_MDV.Zur_Auswertung()
         End Select
         Me.Close()
     End Sub
 
-    Private Sub Geloeste_uebergeben(ByVal geloest() As Short, ByVal geloest_save() As Short)
+    Private Sub Geloeste_uebergeben(ByVal geloest() As Short, ByVal geloest_save() As Short, ByVal bearbeitet() As Short)
         For i As Short = 1 To AZ_Spieler
-            geloest(i) = geloest_save(i)
+            geloest(i) = geloest_save(i) : bearbeitet(i) = Fragen(i)
         Next
     End Sub
 

@@ -57,7 +57,7 @@ Public Class SpielbrettTests
     Public Sub Wuerfelspiel_laeuft_bis_zur_Auswertung()
         Run(Sub()
                 ' Always a 3: Schlaumaus reaches field 21 (event: right, 3 forward) and wins on her
-                ' 12th task; Mr. Big misses his 2nd task and solves 10 of 11.
+                ' 12th task; Mr. Big misses his 2nd task and solves 10 of his 11.
                 Dim B = Brett_starten(New Wuerfel(3))
                 Dim Spieler = {"Schlaumaus", "Mr. Big"}, Aufgaben = {0, 0}
                 Dim s = 0
@@ -77,11 +77,20 @@ Public Class SpielbrettTests
                 Assert.True(A.Visible)
                 Assert.True(B.IsDisposed)
                 Assert.Equal(12, F.Menue_Einheiten.Anzahl_Aufgaben)
-                Assert.Contains("von 12 Aufgaben 12 Aufgaben", A.lb_Auswertung.Text)
+                ' Each player is rated on their own tasks, and the saved list numbers them 1 to n.
+                Dim Pruefen = Sub(Satz As String, n As Integer)
+                                  Assert.Matches(Satz, A.lb_Auswertung.Text)
+                                  Dim Pfad = IO.Path.GetTempFileName()
+                                  IO.File.Delete(Pfad) : A.Datei_sichern(Pfad)
+                                  Dim Nummern = Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(Pfad), "(\d+)\) ")
+                                  IO.File.Delete(Pfad)
+                                  Assert.Equal(Enumerable.Range(1, n), Nummern.Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value)))
+                              End Sub
+                Pruefen("von 12 Aufgaben 12 Aufgaben +vollständig gelöst, das sind 100 Prozent. Von 60 ", 12)
                 Klick(A.bn_Weiter)
                 If A.pb_Lob_bn.Visible Then Klick(A.pb_Lob_bn)
                 Assert.Contains("Mr. Big", A.lb_Auswertung.Text)
-                Assert.Contains("von 12 Aufgaben 10 Aufgaben", A.lb_Auswertung.Text)
+                Pruefen("von 11 Aufgaben 10 Aufgaben +vollständig gelöst, das sind 90,9 Prozent. Von 55 ", 11)
                 Klick(A.bn_Abbrechen)
                 Assert.True(F.Form_Start.Visible)
             End Sub)
