@@ -601,6 +601,10 @@ Public Class Auswertung_Geo
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD_Drucken.PrintPage
         'Einige Vorüberlegungen um den Ausdruck zu steuern. Es gibt von PrintDocument das Steuerobjekt PrintPageEventArgs (hier e genannt).
         'Um den Inhalt des Dokuments zu erzeugen nimmt man  e.Graphics, das Graphics-Objekt von PrintPageEventArgs.
+        ' Mono's printer reports PageUnit Display and the printer's DpiX, but draws text at 1 point per
+        ' unit instead of 1/100 inch. The layouts draw only text, so one scale to 72 % puts the page
+        ' where they place it. Mono's preview is right already.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PD_Drucken.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72)
 
         Select Case Kennung
             Case 1 : Drucken_Einheiten(e)

@@ -178,6 +178,9 @@ Public Class Lernspielhilfe
     ''' and the picture 50 units below it.
     ''' </summary>
     Private Sub Hilfe_drucken_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Hilfe_drucken.PrintPage
+        ' Mono's printer draws text at 1 point per unit instead of 1/100 inch, but the picture in
+        ' 1/100 inch; in points scaled to 1/100 inch both land where the code places them.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72, 0.72)
         Dim ukFont As Font = New Font("Microsoft Sans Serif", 12)
         Dim Rand_oben As Single = 25
         Dim Rand_links As Single = e.MarginBounds.Left

@@ -242,6 +242,8 @@ Public Class AuswertungTests
                     Assert.Contains("70 Prozent", Pdf)
                     Assert.Contains("Bearbeitete Aufgaben:", Pdf)
                     Assert.Contains(Aufgabe(Kennung, 1, "________").Split(CChar(vbCr))(0).Trim(), Pdf)
+                    Assert.Contains(Aufgabe(Kennung, 10, "________").Split(CChar(vbCr))(0).Trim(), Pdf)
+                    Assert.Contains("Seite 1", Pdf)
                     Klick(A.bn_Abbrechen)
                 Finally
                     Aufraeumen()
