@@ -1157,8 +1157,11 @@ Public Class Auswertung_Geo
 
     Private Sub Vorschau()
         ' Mono's preview leaves its own PrintController on PD_Drucken, so a later Print would only
-        ' render another preview; the document gets its controller back.
+        ' render another preview; the document gets its controller back. Mono's print dialog leaves
+        ' one too, which the preview would keep and print through, showing no page; so the preview
+        ' starts from a plain one.
         Dim Steuerung As PrintController = PD_Drucken.PrintController
+        PD_Drucken.PrintController = New StandardPrintController
         PD_Vorschau.ShowDialog()
         PD_Drucken.PrintController = Steuerung
     End Sub

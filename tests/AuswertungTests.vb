@@ -77,8 +77,9 @@ Public Class AuswertungTests
     End Sub
 
     ''' <summary>
-    ''' Runs a step that prints (its print dialog is answered with OK) and hands back the text of the
-    ''' PDF that cups-pdf writes into the Out folder of /etc/cups/cups-pdf.conf.
+    ''' Runs a step that prints (its print dialog's own OK is clicked, which under Mono leaves a print
+    ''' controller on the document) and hands back the text of the PDF that cups-pdf writes into the
+    ''' Out folder of /etc/cups/cups-pdf.conf.
     ''' </summary>
     Private Function Pdf_Text(Schritt As Action) As String
         Dim Out = "/var/spool/cups-pdf/${USER}"
@@ -88,7 +89,10 @@ Public Class AuswertungTests
         Dim Heim = IO.File.ReadAllLines("/etc/passwd").First(Function(z) z.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
         Dim Ordner = Out.Replace("${HOME}", Heim).Replace("${USER}", Environment.UserName)
         Dim Alt = If(IO.Directory.Exists(Ordner), IO.Directory.GetFiles(Ordner, "*.pdf"), {})
-        Modal(Schritt, DialogResult.OK)
+        Modal(Schritt, DialogResult.OK, Function(Fenster)
+                                            Fenster.AcceptButton.PerformClick()
+                                            Return ""
+                                        End Function)
         Dim Text As String = "", Neu As String = Nothing
         Dim Fertig = Warten(Function()
                                 If Not IO.Directory.Exists(Ordner) Then Return False
@@ -219,6 +223,11 @@ Public Class AuswertungTests
                     Assert.Contains("Klasse 7b", Pdf)
                     Assert.Contains("Lösungen:", Pdf)
                     Assert.Contains(If(Kennung = 1, "4,5 m = 451 cm", "m = 451 g"), Pdf)
+                    ' A preview after the print renders its page, it does not print again.
+                    Dim Vorschau As Boolean? = Nothing
+                    AddHandler A.PD_Drucken.PrintPage, Sub() Vorschau = A.PD_Drucken.PrintController.IsPreview
+                    Modal(Sub() Klick(A.VorschauLoesungenToolStripMenuItem), DialogResult.OK, Function(Fenster) Warten(Function() Vorschau.HasValue).ToString())
+                    Assert.True(Vorschau)
                     Klick(A.bn_Abbrechen)
                     Assert.True(F.Form_Start.Visible)
                 Finally
