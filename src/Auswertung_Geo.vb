@@ -611,8 +611,9 @@ Public Class Auswertung_Geo
         'Um den Inhalt des Dokuments zu erzeugen nimmt man  e.Graphics, das Graphics-Objekt von PrintPageEventArgs.
         ' Mono's printer reports PageUnit Display and the printer's DpiX, but draws text at 1 point per
         ' unit instead of 1/100 inch. The layouts draw only text, so one scale to 72 % puts the page
-        ' where they place it. Mono's preview is right already.
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PD_Drucken.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72)
+        ' where they place it. Mono's preview is right already. Mono keeps the page's Graphics from
+        ' one page to the next, so the transform is set anew rather than scaled again.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PD_Drucken.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
 
         Select Case Kennung
             Case 1 : Drucken_Einheiten(e)

@@ -79,9 +79,9 @@ Public Class AuswertungTests
     ''' <summary>
     ''' Runs a step that prints (its print dialog's own OK is clicked, which under Mono leaves a print
     ''' controller on the document) and hands back the text of the PDF that cups-pdf writes into the
-    ''' Out folder of /etc/cups/cups-pdf.conf.
+    ''' Out folder of /etc/cups/cups-pdf.conf; Woerter gets each word with its box (pdftotext -bbox).
     ''' </summary>
-    Private Function Pdf_Text(Schritt As Action) As String
+    Private Function Pdf_Text(Schritt As Action, Optional ByRef Woerter As String = Nothing) As String
         Dim Out = "/var/spool/cups-pdf/${USER}"
         For Each Zeile In IO.File.ReadAllLines("/etc/cups/cups-pdf.conf")
             If Zeile.StartsWith("Out ") Then Out = Zeile.Substring(4).Trim()
@@ -104,6 +104,9 @@ Public Class AuswertungTests
                                 Return P.ExitCode = 0 AndAlso Text.Trim() <> ""
                             End Function, 30000)
         Assert.True(Fertig, "kein PDF in " & Ordner & " (läuft stubs/drucker.sh?)")
+        Dim Boxen = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & Neu & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
+        Woerter = Boxen.StandardOutput.ReadToEnd()
+        Boxen.WaitForExit()
         IO.File.Delete(Neu)
         Return Text
     End Function
@@ -244,15 +247,19 @@ Public Class AuswertungTests
     Public Sub Auswertung_wird_als_PDF_gedruckt(Kennung As Integer)
         Run(Sub()
                 Try
-                    Dim A = Auswertung_oeffnen(Kennung, 10, False, 7)
+                    Dim A = Auswertung_oeffnen(Kennung, 50, False, 35)
                     Assert.NotNull(Modal(Sub() Klick(A.VorschauToolStripMenuItem)))
-                    Dim Pdf = Pdf_Text(Sub() Klick(A.DruckerToolStripMenuItem))
+                    Dim Woerter As String = Nothing
+                    Dim Pdf = Pdf_Text(Sub() Klick(A.DruckerToolStripMenuItem), Woerter)
                     Assert.Contains("Liebe Anna,", Pdf)
                     Assert.Contains("70 Prozent", Pdf)
                     Assert.Contains("Bearbeitete Aufgaben:", Pdf)
                     Assert.Contains(Aufgabe(Kennung, 1, "________").Split(CChar(vbCr))(0).Trim(), Pdf)
-                    Assert.Contains(Aufgabe(Kennung, 10, "________").Split(CChar(vbCr))(0).Trim(), Pdf)
-                    Assert.Contains("Seite 1", Pdf)
+                    Assert.Contains(Aufgabe(Kennung, 50, "________").Split(CChar(vbCr))(0).Trim(), Pdf)
+                    Assert.Contains("Seite 2", Pdf)
+                    ' Every page is drawn at the scale of page 1: each "Seite n" stands as high on its page.
+                    Dim Fuss = Text.RegularExpressions.Regex.Matches(Woerter, "yMin=""(\d+)[^>]*>Seite<").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value)
+                    Assert.Single(Fuss.Distinct())
                     Klick(A.bn_Abbrechen)
                 Finally
                     Aufraeumen()
