@@ -304,7 +304,7 @@ Public Class Auswertung_Geo
                 Satz_4 = "das sind " & PS & " Prozent einer sehr guten Leistung. "
             Else
                 If Textaufgaben Then Zeitaufgabe_Nomen = " Textaufgabe" Else Zeitaufgabe_Nomen = " Aufgabe"
-                If geloest(S_Zaehler) = 1 Then Zeitaufgabe_Nomen &= " " Else Zeitaufgabe_Nomen &= "n "
+                If Anzahl_Aufgaben = 1 Then Zeitaufgabe_Nomen &= " " Else Zeitaufgabe_Nomen &= "n "
                 ' Percentage of solved tasks against the set count, rounded to one decimal. 7 of
                 ' 12 gives Round(7000 / 12) = 583, then 58.3.
                 PS = Math.Round((geloest(S_Zaehler) * 1000) / Anzahl_Aufgaben) / 10

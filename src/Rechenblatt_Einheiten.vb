@@ -5,6 +5,7 @@ Public Class Rechenblatt_Einheiten
     Friend Musik As Boolean
     Friend geloest_Brettspiel As Short
     Friend geloest_save(3) As Short
+    Friend geloest(6) As Short
     Friend Brettspiel As Boolean
     Private Kennzahl As String
     Private Eigene_Wahl As Boolean
@@ -26,7 +27,7 @@ Public Class Rechenblatt_Einheiten
     Dim Zeit As Long
     Dim Schwierigkeitsgrad, Aufgaben_wiederholen As Boolean
     Dim Loesung As String
-    Dim Zaehler_Falsch As Short = 1, geloest(6) As Short
+    Dim Zaehler_Falsch As Short = 1
     Dim ungeloest As String, Zeit_pro_Spieler(6) As Integer, Spieler(6) As Short, Zeit_zu_Ende As Short
     Dim Umrechnungszahl As Double
     Dim Pfad As String, Komm_Richtig(9) As String, Bild As Bitmap, Bildzaehler As Short, Nr As Short

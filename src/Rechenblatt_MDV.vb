@@ -28,7 +28,7 @@ Public Class Rechenblatt_MDV
     Dim Loesung As String 'Zur Lösung der Aufgabe
     Dim Zaehler_Falsch As Short = 1
 
-    Dim geloest(6) As Short
+    Friend geloest(6) As Short
     Dim ungeloest As String
     Dim Zeit_pro_Spieler(6) As Integer
     Dim Spieler(6) As Short

@@ -53,7 +53,7 @@ Partial Public Class Rechenblatt_PK
     Private LSG As Double
 
     Private Zaehler_Falsch As Int16 = 1
-    Private geloest(6) As Int16
+    Friend geloest(6) As Int16
     Private Sound_und_Laenge(10, 1) As String
     Private ungeloest As String
     Private Zeit_pro_Spieler(6) As Integer

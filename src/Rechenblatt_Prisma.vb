@@ -15,6 +15,7 @@ Partial Public Class Rechenblatt_Prisma
     ''' Four elements, indices 0 to 3.
     ''' </summary>
     Friend geloest_save(3) As Short
+    Friend geloest(6) As Short
     Friend Brettspiel As Boolean
     ''' <summary>
     ''' The seed is the current millisecond, 0 to 999, so at most 1000 different random sequences
@@ -43,7 +44,7 @@ Partial Public Class Rechenblatt_Prisma
     Dim Loesung(5) As Double
     Dim LSG As Double
     Dim Zaehler_Falsch As Short = 1
-    Dim geloest(6) As Short, ungeloest As String
+    Dim ungeloest As String
     Dim Sound_und_Laenge(10, 1) As String
     Dim Zeit_pro_Spieler(6) As Integer
     Dim Spieler(6) As Short

@@ -59,31 +59,33 @@ Public Class Spielbrett
         ' poses the task; later turns set its task counter to the player's next task number, so
         ' the task goes into that player's own Druck entry with its own number. The turn still
         ' holds this one task: the tasks before it count as done for the sheet's check whether
-        ' every task of the turn was solved. At the end of the turn the sheet calls
-        ' Fragen_beantwortet or vor_oder_zurueck, hides itself and shows the board again.
+        ' every task of the turn was solved. The player's solved tasks so far are moved from
+        ' geloest_save into the sheet's geloest, which its label shows and the turn's end adds back.
+        ' At the end of the turn the sheet calls Fragen_beantwortet or vor_oder_zurueck, hides
+        ' itself and shows the board again.
         Select Case Kennung
             Case 1
                 With Rechenblatt_Einheiten
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .geloest(S_Zaehler) = .geloest_save(S_Zaehler) : .geloest_save(S_Zaehler) = 0 : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 4
                 With Rechenblatt_Prisma
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .geloest(S_Zaehler) = .geloest_save(S_Zaehler) : .geloest_save(S_Zaehler) = 0 : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 5
                 With Rechenblatt_PK
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .geloest(S_Zaehler) = .geloest_save(S_Zaehler) : .geloest_save(S_Zaehler) = 0 : .Aufgaben_Stellen()
                     .Show()
                 End With
             Case 6
                 With Rechenblatt_MDV
                     .S_Zaehler = S_Zaehler
-                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .Aufgaben_Stellen()
+                    If Rechenblatt_gestartet Then .A_Zaehler = Fragen(S_Zaehler) + 1 : .Anzahl_Aufgaben = .A_Zaehler : .geloest_Brettspiel = Fragen(S_Zaehler) : .geloest(S_Zaehler) = .geloest_save(S_Zaehler) : .geloest_save(S_Zaehler) = 0 : .Aufgaben_Stellen()
                     .Show()
                 End With
         End Select

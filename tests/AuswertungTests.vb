@@ -163,7 +163,7 @@ Public Class AuswertungTests
     <InlineData(1, 11, 10, 3, False)>
     <InlineData(1, 10, 6, 4, False)>
     <InlineData(6, 20, 9, 5, False)>
-    <InlineData(6, 10, 4, 5, False)>
+    <InlineData(6, 10, 1, 5, False)>
     Public Sub Note_Text_und_Lob_folgen_den_Regeln(Kennung As Integer, Anzahl As Integer, Geloest As Integer, Text_Nr As Integer, Lob As Boolean)
         Run(Sub()
                 Try
@@ -171,6 +171,7 @@ Public Class AuswertungTests
                     Dim Erwartet = Text_Auswertung(Text_Nr)
                     If Text_Nr = 1 Then Erwartet &= vbCr & "(" & If(Kennung = 1, 10, 5) & " Aufgaben)!"
                     Assert.Equal(Erwartet, A.lb_Note.Text)
+                    If Text_Nr > 1 Then Assert.Contains("von " & Anzahl & " Aufgaben " & Geloest & " Aufgabe" & If(Geloest = 1, " ", "n "), A.lb_Auswertung.Text)
                     Assert.True(A.bn_Neues_Spiel.Visible)
 
                     Klick(A.bn_Abbrechen)

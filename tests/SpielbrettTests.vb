@@ -37,17 +37,21 @@ Public Class SpielbrettTests
     ''' <summary>
     ''' One turn: 'Aufgabe' on the board, the task on the sheet for the named player, answered right
     ''' or wrong (three tries), then the sheet's 'Würfelspiel' button hands the turn back to the board.
+    ''' Given the player's solved tasks before it and the task's number, the sheet's label is checked.
     ''' </summary>
-    Private Sub Zug(B As Spielbrett, Spieler As String, richtig As Boolean)
+    Private Sub Zug(B As Spielbrett, Spieler As String, richtig As Boolean, Optional Geloest As Integer = -1, Optional Nr As Integer = 0)
         Klick(B.bn_Aufgabe)
         Dim R = F.Rechenblatt_Einheiten
         Assert.True(R.Visible And Not B.Visible)
         Assert.Contains(Spieler & "!", R.lb_Aufforderung.Text)
+        Dim Stand = Function(n As Integer) "Gelöste Aufgaben: " & vbCr & n & " von " & Nr
+        If Geloest >= 0 Then Assert.Equal(Stand(Geloest), R.lb_Geloeste_Aufgaben.Text)
         Dim Loesung = CStr(GetType(Rechenblatt_Einheiten).GetField("Loesung", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(R))
         Do
             R.tb_Eingabe.Text = If(richtig, Loesung, Loesung & "1")
             Klick(R.bn_Loesung)
         Loop While R.bn_Loesung.Visible
+        If Geloest >= 0 Then Assert.Equal(Stand(Geloest + If(richtig, 1, 0)), R.lb_Geloeste_Aufgaben.Text)
         Assert.Equal("Würfelspiel", R.bn_Naechste_A.Text)
         Klick(R.bn_Naechste_A)
         Assert.True(B.Visible And Not R.Visible)
@@ -59,11 +63,14 @@ Public Class SpielbrettTests
                 ' Always a 3: Schlaumaus reaches field 21 (event: right, 3 forward) and wins on her
                 ' 12th task; Mr. Big misses his 2nd task and solves 10 of his 11.
                 Dim B = Brett_starten(New Wuerfel(3))
-                Dim Spieler = {"Schlaumaus", "Mr. Big"}, Aufgaben = {0, 0}
+                Dim Spieler = {"Schlaumaus", "Mr. Big"}, Aufgaben = {0, 0}, Geloest = {0, 0}
                 Dim s = 0
                 Do Until B.bn_Auswertung.Visible
                     Aufgaben(s) += 1
-                    Zug(B, Spieler(s), Not (s = 1 And Aufgaben(s) = 2))
+                    Dim richtig = Not (s = 1 And Aufgaben(s) = 2)
+                    ' The sheet counts the player's own solved tasks and tasks of all turns.
+                    Zug(B, Spieler(s), richtig, Geloest(s), Aufgaben(s))
+                    If richtig Then Geloest(s) += 1
                     If B.bn_Wuerfeln.Enabled Then Klick(B.bn_Wuerfeln)
                     If Not B.Ereignis_gewesen And Not B.bn_Auswertung.Visible Then s = 1 - s
                     Assert.Contains(Spieler(s), B.lb_Anzeige.Text)
