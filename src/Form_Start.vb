@@ -105,9 +105,9 @@ Public Class Form_Start
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler = 6 Then
             Timer_Start.Enabled = False
-            ' Stopping at 6 leaves the counter on 5, so the title animation continues from
-            ' Titelbilder(5) and shows frames 5 to 10.
-            Bildzaehler = 5
+            ' Stopping at 6 resets the counter to 1, so the title animation starts at
+            ' Titelbilder(1) and shows frames 1 to 10.
+            Bildzaehler = 1
             Timer_Startbild.Enabled = True
         End If
 
