@@ -53,4 +53,10 @@ Public Class Hilfe_Einheiten
         Rechenblatt_Einheiten.Show()
     End Sub
 
+    Private Sub Hilfe_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        pb_hilfe.Image = Nothing
+        If Bild IsNot Nothing Then Bild.Dispose()
+        Bild = Nothing
+    End Sub
+
 End Class
