@@ -87,6 +87,7 @@ Partial Public Class Menue_Einheiten
         Aufgabenzahl = Anzahl_Aufgaben
         gb_Grundeinstellungen.Visible = False
         Call Menue_aktivieren()
+        If Brettspiel Then TestenToolStripMenuItem.Enabled = False
     End Sub
 
     Private Sub bn_Abbruch_Einst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Abbruch_Einst.Click
