@@ -84,6 +84,7 @@ Partial Public Class Menue_MDV
         ' The panel is hidden only after the menu is re-enabled, so the user always ends up with a
         ' usable menu.
         Menue_aktivieren()
+        If Brettspiel = True Then TestenToolStripMenuItem.Enabled = False
         gb_Grundeinstellungen.Visible = False
 
     End Sub
