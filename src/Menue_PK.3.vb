@@ -118,6 +118,7 @@ Partial Public Class Menue_PK
         ' Menue_aktivieren re-enables the menu items and setting labels that Menue_deaktivieren
         ' turned off when the panel opened, and it also sets LW to 13.
         Menue_aktivieren()
+        If Brettspiel = True Then TestenToolStripMenuItem.Enabled = False
         gb_Grundeinstellungen.Visible = False
         ' LW is handed to the help form as Hilfekennung, so it has to follow whichever panel is
         ' showing: 10 while picking players, 53 in the settings panel, 13 in the menu.
@@ -704,6 +705,7 @@ Partial Public Class Menue_PK
     ''' </summary>
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Menue_deaktivieren()
+        LW = 53
         gb_Grundeinstellungen.Visible = True
         Me.AcceptButton = bn_Grundeinstellungen_OK
     End Sub
