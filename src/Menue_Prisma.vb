@@ -103,6 +103,7 @@ Partial Public Class Menue_Prisma
         nd_Aufgabenzahl.Value = Anzahl_Aufgaben
 
         Menue_aktivieren()
+        If Brettspiel Then TestenToolStripMenuItem.Enabled = False
         gb_Grundeinstellungen.Visible = False
 
     End Sub
@@ -643,6 +644,7 @@ Partial Public Class Menue_Prisma
     ''' fewer than two players it stays off and a message explains why.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
 
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
@@ -677,6 +679,7 @@ Partial Public Class Menue_Prisma
 
 
         End If
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
 
     ''' <summary>

@@ -301,8 +301,7 @@ Public Class PrismaTests
                 Assert.Equal(7, CInt(M.Anzahl_Aufgaben))
                 Assert.Equal({"Lösungsversuche: 1", "Sprache: ein", "p = 3,14", "Schwierigkeit: schwer", "Aufgabenzahl: 7"},
                              {M.lb_LoesungsV.Text, M.lb_Musik.Text, M.lb_Pi.Text, M.lb_schwierig.Text, M.lb_AZahl.Text})
-                Assert.False(M.AufgabenDruckenToolStripMenuItem.Enabled)   ' board game on: no worksheet, no test mode
-                Assert.StartsWith("Testmodus nur möglich", Modal(Sub() Klick(M.TestenToolStripMenuItem)))
+                Assert.False(M.AufgabenDruckenToolStripMenuItem.Enabled Or M.TestenToolStripMenuItem.Enabled)   ' board game on: no worksheet, no test mode
                 Menue(M.LernspielToolStripMenuItem1, M.Grundeinstellungen_1_ToolStripMenuItem)
                 Assert.True(M.gb_Grundeinstellungen.Visible And Not M.LernspielToolStripMenuItem1.Enabled)
                 Klick(M.bn_Abbruch_Einst)
