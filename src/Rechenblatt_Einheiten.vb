@@ -156,7 +156,6 @@ Public Class Rechenblatt_Einheiten
         tb_Eingabe.Enabled = True : tb_Eingabe.Text = "" : lb_Aufforderung.Text = ""
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = My.Forms.Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If Zeitgrenze = True Then
                     ' Players whose Spieler entry is 0 have run out of time and are skipped. Once
                     ' past the last player, either the game ends or the method restarts itself.
@@ -171,6 +170,7 @@ Public Class Rechenblatt_Einheiten
                         End If
                     End While
                 End If
+                lb_Punkte.Text = My.Forms.Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If AZ_Spieler > 1 Then Spieler_deaktivieren()
                 If Spielerliste(S_Zaehler, 1) = "m" Then Anrede = "Lieber " : Anrede1 = " lieber " _
                 Else Anrede = "Liebe " : Anrede1 = " liebe "
@@ -326,6 +326,7 @@ Public Class Rechenblatt_Einheiten
         End Select
     End Sub
     Public Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
         If Wertung = "OK" Then
             ' A solved task gets its solution, a failed or selected task gets a blank line.
             ' Entries for the player rows end with ";".
@@ -721,6 +722,7 @@ Public Class Rechenblatt_Einheiten
         ' The task value is kept as text before the factor is applied. The time branch builds its
         ' own value and sets Aufgabe again.
         Aufgabe = Umrechnungszahl
+        If Bild IsNot Nothing Then pb_MassFigur.Image = Nothing : Bild.Dispose()
         Select Case Auswahl(Einheit)
             Case "Längeneinheiten"
                 Bild = Bitmap.FromFile(Pfad & "/Bilder/Laenge.jpg") : pb_MassFigur.Image = Bild
@@ -802,6 +804,7 @@ Public Class Rechenblatt_Einheiten
     End Sub
     Public Sub Werte_in_die_Druckvorlage()
         Dim ziffer As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
         ' One-digit numbers get a leading space so that " 7) " and "12) " line up on the
         ' worksheet.
         If A_Zaehler > 9 Then ziffer = (A_Zaehler) & ") " Else ziffer = (" " & A_Zaehler) & ") "
