@@ -141,7 +141,7 @@ Partial Public Class Rechenblatt_PK
                 Anzahl_Aufgaben = Menue_PK.Anzahl_Aufgaben
             End If
             lb_Zeitanzeige.Visible = False
-            bn_Hilfe.Visible = True
+            bn_Hilfe.Visible = Not Brettspiel
         End If
         ' Draws 0 to Ende - 1 on purpose. In sequential mode, Aufgaben_Stellen adds 1 before the
         ' first task, so the first figure is 1 to Ende. With Ende = 3 and a draw of 2, the figures
@@ -382,6 +382,7 @@ Partial Public Class Rechenblatt_PK
                     A_Zaehler = A_Zaehler + 1
                 End If
                 Aufgaben_Stellen()
+                Exit Sub
             End If
         Else
             ' With the board game and no time limit, Anzahl_Aufgaben is 1, so each player solves
@@ -394,8 +395,7 @@ Partial Public Class Rechenblatt_PK
             Exit Sub
         End If
 
-        ' This line is also reached after a recursive call returns, while the game-end paths exit
-        ' before it.
+        ' The recursive calls and the game-end paths exit before this line.
         bn_Loesung.Visible = True
 
     End Sub
