@@ -38,12 +38,12 @@ Partial Public Class Rechenblatt_Prisma
                 If tb_Eingabe2.Text = Loesungstext(2) Then
                     Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung2.Text & " " & Loesungstext(2) & " " & lb_B2.Text & ";  "
                 Else
-                    Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung2.Text & " ________ " & lb_B2.Text & ";  " & ChrW(13) & "" & ChrW(13) & "                  "
+                    Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung2.Text & " ________ " & lb_B2.Text & ";  "
                 End If
                 If tb_Eingabe3.Text = Loesungstext(3) Then
                     Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung3.Text & " " & Loesungstext(3) & " " & lb_B3.Text & ";  " & ChrW(13) & "                  "
                 Else
-                    Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung3.Text & " ________ " & lb_B3.Text & ";  "
+                    Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung3.Text & " ________ " & lb_B3.Text & ";  " & ChrW(13) & "                  "
                 End If
                 If tb_Eingabe4.Text = Loesungstext(4) Then
                     Druck(S_Zaehler, A_Zaehler) = Druck(S_Zaehler, A_Zaehler) & lb_Loesung4.Text & " " & Loesungstext(4) & " " & lb_B4.Text & ";  "
