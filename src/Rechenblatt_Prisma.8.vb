@@ -381,13 +381,13 @@ Partial Public Class Rechenblatt_Prisma
     End Sub
 
     ''' <summary>
-    ''' Background play returns at once, and StopUhr.Start does not reset the stopwatch. Only
-    ''' Sprechen_abbrechen clears the elapsed time, so without that call a new prompt inherits the
-    ''' old elapsed milliseconds and its animation can end on the first tick.
+    ''' Background play returns at once, and StopUhr.Start does not reset the stopwatch. The
+    ''' elapsed time is therefore cleared here before starting, so each prompt is timed from zero.
     ''' </summary>
     Sub Sprechen()
         If Musik Then
             My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background)
+            StopUhr.Reset()
             StopUhr.Start()
             Timer1.Enabled = True
         End If
