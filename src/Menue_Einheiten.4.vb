@@ -688,6 +688,7 @@ Partial Public Class Menue_Einheiten
     ''' </summary>
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Call Menue_deaktivieren()
+        LW = 51
         gb_Grundeinstellungen.Visible = True
         Me.AcceptButton = bn_Grundeinstellungen_OK
     End Sub

@@ -705,6 +705,7 @@ Partial Public Class Menue_MDV
     End Sub
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Menue_deaktivieren()
+        LW = 52
         gb_Grundeinstellungen.Visible = True
         AcceptButton = bn_Grundeinstellungen_OK
     End Sub

@@ -737,6 +737,7 @@ Partial Public Class Menue_Prisma
 
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Menue_deaktivieren()
+        LW = 52
         gb_Grundeinstellungen.Visible = True
         Me.AcceptButton = bn_Grundeinstellungen_OK
     End Sub
