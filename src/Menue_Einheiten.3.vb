@@ -738,12 +738,14 @@ Partial Public Class Menue_Einheiten
 
         Dim bild As Image
         bild = Image.FromFile(Pfad & "/Bilder/KTH_Titel_Maß_" & Bildzaehler & ".jpg")
+        If pb_Einheiten.BackgroundImage IsNot Nothing Then pb_Einheiten.BackgroundImage.Dispose()
         pb_Einheiten.BackgroundImage = bild
         Bildzaehler = Bildzaehler + 1
 
         If Bildzaehler > 4 Then
 
             pb_Einheiten.BackgroundImage = Nothing
+            bild.Dispose()
             Timer1.Enabled = False
         End If
 

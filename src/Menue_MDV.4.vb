@@ -548,12 +548,14 @@ Partial Public Class Menue_MDV
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim IMG As System.Drawing.Image = System.Drawing.Bitmap.FromFile(Pfad & "/Bilder/KTH_Titel_Dichte_" & Bildzaehler & ".jpg")
+        If pb_Pythagoras.BackgroundImage IsNot Nothing Then pb_Pythagoras.BackgroundImage.Dispose()
         pb_Pythagoras.BackgroundImage = IMG
         Bildzaehler = Bildzaehler + 1
         ' Stops after the fourth title image. Bildzaehler must start at 1, which Form1_Load sets,
         ' and files _1 to _4 must exist.
         If Bildzaehler > 4 Then
             pb_Pythagoras.BackgroundImage = Nothing
+            IMG.Dispose()
             lb_LoesungsV.Visible = True
             Timer1.Enabled = False
         End If
