@@ -601,6 +601,7 @@ Partial Public Class Menue_Einheiten
     ''' panel. It is refused with a message when fewer than two players are registered.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem1.Enabled = True
@@ -635,6 +636,7 @@ Partial Public Class Menue_Einheiten
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
 
     Private Sub lb_LoesungsV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_LoesungsV.Click

@@ -624,6 +624,7 @@ Partial Public Class Menue_MDV
     ''' fewer than two players is refused with a message.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem1.Enabled = True
@@ -655,6 +656,7 @@ Partial Public Class Menue_MDV
             End If
         End If
 
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
     ''' <summary>
     ''' Each status label toggles its flag and also checks the matching radio button, so the

@@ -612,6 +612,7 @@ Partial Public Class Menue_PK
     ''' same items, flags and pictures, or the label and the panel will disagree.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem.Enabled = True
@@ -644,6 +645,7 @@ Partial Public Class Menue_PK
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
 
     ''' <summary>
