@@ -132,6 +132,7 @@ Partial Public Class Rechenblatt_PK
         lb_Aufgabe1.Visible = True
         pb_Aufgabe2.Visible = True
         lb_Aufgabe2.Visible = True
+        If Bild IsNot Nothing Then pb_GeoFigur.Image = Nothing : Bild.Dispose()
         Bild = Bitmap.FromFile(Pfad & "/Bilder/Kegel" & ".jpg")
         pb_GeoFigur.Image = Bild
         If Aufgabe_in_die_Datei Then

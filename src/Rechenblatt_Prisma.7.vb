@@ -187,6 +187,7 @@ Partial Public Class Rechenblatt_Prisma
         End Select
 
         ' GeoFigur suchen und zuordnen
+        If Bild IsNot Nothing Then pb_GeoFigur.Image = Nothing : Bild.Dispose()
         Bild = Image.FromFile(Pfad & "/Bilder/Zylinder.jpg")
         pb_GeoFigur.Image = Bild
 
