@@ -223,4 +223,10 @@ Public Class Hilfe_PK
         bn_H_weiter1.Visible = True
 
     End Sub
+
+    Private Sub Hilfe_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        pb_hilfe.Image = Nothing
+        If Bild IsNot Nothing Then Bild.Dispose()
+        Bild = Nothing
+    End Sub
 End Class

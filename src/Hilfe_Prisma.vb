@@ -143,4 +143,10 @@ Public Class Hilfe_Prisma
         pb_hilfe.Image = Bild
         bn_H_Weiter.Visible = True
     End Sub
+
+    Private Sub Hilfe_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        pb_hilfe.Image = Nothing
+        If Bild IsNot Nothing Then Bild.Dispose()
+        Bild = Nothing
+    End Sub
 End Class
