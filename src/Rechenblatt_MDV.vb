@@ -232,9 +232,6 @@ Public Class Rechenblatt_MDV
         ' method again.
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
-
-                if AZ_Spieler > 1 then Spieler_deaktivieren()
 
                 If Zeitgrenze = True Then
                     ' With a time limit, players whose Spieler entry is 0 are skipped. Running
@@ -256,6 +253,8 @@ Public Class Rechenblatt_MDV
                         End If
                     End While
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
+                if AZ_Spieler > 1 then Spieler_deaktivieren()
 
 
                 If Spielerliste(S_Zaehler, 1) = "m" Then

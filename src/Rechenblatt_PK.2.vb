@@ -195,7 +195,6 @@ Partial Public Class Rechenblatt_PK
 
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If Zeitgrenze = True Then
                     ' A player whose Spieler entry is 0 has run out of time and is skipped.
                     ' Passing the last player ends the game if nobody is left. Otherwise the
@@ -216,6 +215,7 @@ Partial Public Class Rechenblatt_PK
                         End If
                     End While 'Ende Spieler deaktivieren
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 If AZ_Spieler > 1 Then 'Ein anderer Spieler ist an der Reihe
                     Spieler_deaktivieren()

@@ -35,7 +35,6 @@ Partial Public Class Rechenblatt_Prisma
             ' mode), moves on to the next task except when printing, and calls itself again.
             If S_Zaehler <= AZ_Spieler Then         ' man kann durch Klick den Lösungsschritt,
                 'übergehen; dann wird der S_Zaehler erhöht, Bei einer weiteren Lösung durch Klick würde bei ausgehendem S_Zaehler = AZ_Spieler eine Fehlermeldung angezeigt, deshalb ist die Bedingung eingebaut, also die nächste Aufgabe, siehe else- Zweig
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 ' Players whose Spieler entry is 0 are skipped. Once the counter passes
                 ' AZ_Spieler, the game either ends or Aufgaben_Stellen runs again and its wrap
@@ -57,6 +56,7 @@ Partial Public Class Rechenblatt_Prisma
                         End If
                     Loop
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 ' With one player there is nothing to highlight.
                 If AZ_Spieler > 1 Then Spieler_deaktivieren()
