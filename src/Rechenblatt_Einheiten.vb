@@ -203,7 +203,7 @@ Public Class Rechenblatt_Einheiten
             Else
                 If Brettspiel = False Then S_Zaehler = 1
                 If Arbeitsblatt_drucken = False Then A_Zaehler = A_Zaehler + 1
-                Aufgaben_Stellen()
+                Aufgaben_Stellen() : Exit Sub
             End If
         Else
             If Brettspiel = True Then Brettspiel_starten() Else _

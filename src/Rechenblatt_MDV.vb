@@ -322,6 +322,7 @@ Public Class Rechenblatt_MDV
                 ' hands its number on to the next one.
                 If Arbeitsblatt_drucken = False Then A_Zaehler += 1
                 Aufgaben_Stellen()
+                Exit Sub
             End If
         Else ''''''Spielende''''''''
             If Brettspiel = True Then

@@ -187,6 +187,7 @@ Partial Public Class Rechenblatt_Prisma
                 ' In print mode bn_Loesung_Click advances A_Zaehler itself.
                 If Arbeitsblatt_drucken = False Then A_Zaehler += 1
                 Aufgaben_Stellen()
+                Exit Sub
             End If
 
         Else          '(AnzahlAufgaben erreicht)
@@ -197,7 +198,7 @@ Partial Public Class Rechenblatt_Prisma
             End If
             Exit Sub
         End If
-        ' Also reached after the recursive call above returns.
+        ' The recursive call and the game-end paths exit before this line.
         bn_Loesung.Visible = True            'in allen Faellen soll die Schaltflaeche zum Loesungen aufrufen sichtbar sein
 
     End Sub
