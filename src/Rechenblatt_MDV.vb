@@ -523,6 +523,7 @@ Public Class Rechenblatt_MDV
     Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
         Dim Zaehler1 As Integer
         Dim Antwort As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         If Wertung = "OK" Then
             Antwort = Loesung & " " & Benennung & "."
@@ -809,6 +810,7 @@ Public Class Rechenblatt_MDV
 
     Sub Werte_in_die_Druckvorlage()
         Dim Text As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         Dim Buchstabe As Char
         ' Two leading spaces line up one-digit task numbers with two-digit ones.

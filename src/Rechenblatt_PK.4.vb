@@ -17,6 +17,7 @@ Partial Public Class Rechenblatt_PK
         ' Wertung: OK = alle Eingaben waren korrekt
         Dim Lösung_Ausdruck(10) As String
         Dim i As Short
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         ' "OK" is tested first, so a fully correct answer is printed with its values whatever
         ' Arbeitsblatt_drucken holds.

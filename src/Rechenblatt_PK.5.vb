@@ -367,7 +367,7 @@ Partial Public Class Rechenblatt_PK
         End If
         ' The first index is the player row. When a worksheet is being printed, row 2 gets a copy
         ' as well.
-        Druck(S_Zaehler, A_Zaehler) = Aufgabentext & vbCr & vbCr & "      "
+        If A_Zaehler <= UBound(Druck, 2) Then Druck(S_Zaehler, A_Zaehler) = Aufgabentext & vbCr & vbCr & "      "
         If Arbeitsblatt_drucken Then Druck(2, A_Zaehler) = Aufgabentext & vbCr & vbCr & "      "
         ' Maps each short unknown label to a sound name (column 1) and its length (column 0). The
         ' label must match exactly, without " = ". A slot whose label matches no case keeps its

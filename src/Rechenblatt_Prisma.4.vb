@@ -5,6 +5,7 @@ Partial Public Class Rechenblatt_Prisma
 
     '--------allgemeine Subs
     Public Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         ' "OK" writes every solution into the sheet. Any other value writes only the answers the
         ' pupil typed exactly right and leaves a blank line for the rest.

@@ -22,7 +22,7 @@ Partial Public Class Rechenblatt_Prisma
             ' "Kreis" is the only figure printed as a cylinder.
             L0 &= Auswahl(Figur) & "sprisma, gegeben: "
         End If
-        Druck(S_Zaehler, A_Zaehler) = L0 & lb_Aufgabe.Text & "," & vbCr & "      berechne "
+        If A_Zaehler <= UBound(Druck, 2) Then Druck(S_Zaehler, A_Zaehler) = L0 & lb_Aufgabe.Text & "," & vbCr & "      berechne "
         ' When a worksheet is printed, row 2 of Druck gets a second copy of the same text; the
         ' player's row is S_Zaehler.
         If Arbeitsblatt_drucken = True Then Druck(2, A_Zaehler) = L0 & lb_Aufgabe.Text & "," & vbCr & "      berechne "
@@ -184,8 +184,9 @@ Partial Public Class Rechenblatt_Prisma
         End Select
         Anweisungen(5) = GesuchteGröße5 & " " & GegebeneGröße5
         ' Slot 0 appears only in the cylinder text; prisms list slots 1 to 5, with "und" before
-        ' slot 5.
-        If Auswahl(Figur) = "Kreis" Then
+        ' slot 5. A task past Druck's last column is not printed.
+        If A_Zaehler > UBound(Druck, 2) Then
+        ElseIf Auswahl(Figur) = "Kreis" Then
             Druck(S_Zaehler, A_Zaehler) &= GesuchteGröße0 & GegebeneGröße0 & ", " & GesuchteGröße1 & GegebeneGröße1 & ", "
             Druck(S_Zaehler, A_Zaehler) &= GesuchteGröße2 & GegebeneGröße2 & ", " & vbCr & "      " & GesuchteGröße3 & GegebeneGröße3 & ", "
             Druck(S_Zaehler, A_Zaehler) &= GesuchteGröße4 & GegebeneGröße4 & " und " & GesuchteGröße5 & GegebeneGröße5 & "!" & vbCr & "    " & vbCr & "      Lösung: "
