@@ -111,7 +111,7 @@ Public Class Rechenblatt_Einheiten
             ' statements belong to the Then branch.
             If Brettspiel = True Then Anzahl_Aufgaben = 1 : bn_Hilfe.Visible = False Else _
             Anzahl_Aufgaben = My.Forms.Menue_Einheiten.Anzahl_Aufgaben
-            lb_Zeitanzeige.Visible = False : bn_Hilfe.Visible = True
+            lb_Zeitanzeige.Visible = False : bn_Hilfe.Visible = Not Brettspiel
         End If
         For i As Short = 1 To 3
             ' Maximum points per player: in timed play 5 points times minutes times possible tasks
@@ -197,7 +197,7 @@ Public Class Rechenblatt_Einheiten
                     Auffordern("Einheiten", 3100)
                     lb_Geloeste_Aufgaben.Text = _
                          "Gelöste Aufgaben: " & vbCr & geloest(S_Zaehler) & " von " & Anzahl_Aufgaben
-                    bn_Hilfe.Visible = True
+                    bn_Hilfe.Visible = Not Brettspiel
                 End If
                 tb_Eingabe.Visible = True : tb_Eingabe.Select()
             Else

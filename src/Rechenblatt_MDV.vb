@@ -185,7 +185,7 @@ Public Class Rechenblatt_MDV
                 Anzahl_Aufgaben = Menue_MDV.Anzahl_Aufgaben  'Anz_Aufgaben Info an Form3 weitergeben
             End If
             lb_Zeitanzeige.Visible = False
-            bn_Hilfe.Visible = True
+            bn_Hilfe.Visible = Not Brettspiel
         End If
 
         For k = 1 To 3
@@ -289,7 +289,7 @@ Public Class Rechenblatt_MDV
                     StopUhr.Start()
                 Else
                     ungeloest = " von " & Anzahl_Aufgaben
-                    bn_Hilfe.Visible = True
+                    bn_Hilfe.Visible = Not Brettspiel
                 End If
 
                 ' In worksheet mode the solution is shown at once, and OK means the task goes onto

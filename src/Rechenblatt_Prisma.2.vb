@@ -148,7 +148,7 @@ Partial Public Class Rechenblatt_Prisma
                 Anzahl_Aufgaben = Menue_Prisma.Anzahl_Aufgaben
             End If
             lb_Zeitanzeige.Visible = False
-            bn_Hilfe.Visible = True
+            bn_Hilfe.Visible = Not Brettspiel
         End If
 
         ' Ende comes from Auswahl(0) and is the upper bound for the first Figur.
