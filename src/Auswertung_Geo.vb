@@ -1013,6 +1013,7 @@ Public Class Auswertung_Geo
     Sub Sprechen()
         If Musik Then
             My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background)
+            StopUhr.Reset()
             StopUhr.Start()
             Timer1.Enabled = True
         End If

@@ -901,7 +901,7 @@ Public Class Rechenblatt_Einheiten
         ' All three statements only run when speech is on. Timer1 then swaps the animation frames
         ' every 200 ms until Soundzeit has passed.
         If Musik = True Then My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background) : _
-        StopUhr.Start() : Timer1.Enabled = True
+        StopUhr.Reset() : StopUhr.Start() : Timer1.Enabled = True
     End Sub
     Public Sub Sprechen_abbrechen()
         If Musik = True Then Timer1.Enabled = False : pb_Hinweis.Image = Bilder(9) : _

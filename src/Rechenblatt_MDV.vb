@@ -977,6 +977,7 @@ Public Class Rechenblatt_MDV
             My.Computer.Audio.Play(Pfad + Pfadname, AudioPlayMode.Background) 'Schalter
             ' StopUhr is also the clock for the time limit. bn_Sprache_Click refuses to switch
             ' speech on while Zeitgrenze is set.
+            StopUhr.Reset()
             StopUhr.Start()
             Timer1.Enabled = True
         End If

@@ -25,8 +25,9 @@ Partial Public Class Rechenblatt_PK
         '-------------------------------------------------------------------------------------------------------------------------
         If Musik Then
             My.Computer.Audio.Play(Pfad & Pfadname, Microsoft.VisualBasic.AudioPlayMode.Background) 'Sprache aktiviert, Wortlaut wird ausgegeben
-            ' Start does not zero the stopwatch, so the elapsed time counts from the last Reset in
-            ' Sprechen_abbrechen.
+            ' Start does not zero the stopwatch, so it is reset first and each prompt is timed from
+            ' zero.
+            StopUhr.Reset()
             StopUhr.Start() 'Die Stoppuhr misst die Dauer des Sounds
             Timer1.Enabled = True 'Während des Standardsounds kann ein Video ablaufen 
         End If
