@@ -227,6 +227,38 @@ Public Class EinheitenTests
     End Sub
 
     <Fact>
+    Public Sub Testmodus_geht_mit_dem_Spieler_weiter_der_noch_Zeit_hat_auch_ueber_100_Runden()
+        Run(Sub()
+                Dim M = Menue_oeffnen()
+                Klick(M.pb_m_4) : Klick(M.pb_w_1) : Klick(M.bn_Spielerzahl_Bild)  ' Einstein, Dr. Schlau
+                Klick(M.bn_Grundeinstellungen_OK)
+                Klick(M.TestenToolStripMenuItem)
+                Klick(M.Einheitenwahl_1_ToolStripMenuItem1) : Klick(M.bn_Einstellung) : Klick(M.bn_LSP_Start)
+                M.nd_Zeitwahl.Value = 3 : Klick(M.bn_Zeitwahl)
+                Dim R = F.Rechenblatt_Einheiten
+                Dim Restzeit = CType(Feld(R, "Zeit_pro_Spieler"), Integer())
+                Restzeit(1) = 300
+                Eingeben(R, "-1") : Eingeben(R, "-1") : Eingeben(R, "-1") : Klick(R.bn_Naechste_A)
+                Assert.Equal("Lieber Einstein, deine Zeit ist abgelaufen!", R.lb_Aufforderung.Text)
+                Klick(R.bn_Naechster_Spieler)
+                ' Every later round skips Einstein, and the points shown are Dr. Schlau's.
+                For Runde = 1 To 101
+                    Assert.EndsWith("Dr. Schlau!", R.lb_Aufforderung.Text)
+                    Assert.Equal(F.Form_Start.Punkte(2) & " Punkte", R.lb_Punkte.Text)
+                    Eingeben(R, Antwort(R)) : Klick(R.bn_Naechste_A)
+                Next
+                Restzeit(2) = 300
+                Eingeben(R, Antwort(R)) : Klick(R.bn_Naechste_A)
+                Klick(R.bn_Naechster_Spieler)
+                Assert.False(R.bn_Loesung.Visible)   ' the game is over
+                Klick(R.bn_Auswertung)
+                Assert.Equal({0S, 102S}, {M.geloest(1), M.geloest(2)})
+                Assert.Equal(99, CInt(M.Anzahl_Aufgaben))
+                Zum_Start(F.Auswertung_Geo)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Arbeitsblatt_mit_eigenem_Namen_sammelt_die_Aufgaben()
         Run(Sub()
                 Dim M = Menue_oeffnen()

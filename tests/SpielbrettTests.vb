@@ -23,6 +23,7 @@ Public Class SpielbrettTests
         Dim M = F.Menue_Einheiten
         Klick(M.pb_m_1) : Klick(M.pb_m_2) : Klick(M.bn_Spielerzahl_Bild)
         Klick(M.rb_Brettspiel_ja) : Klick(M.bn_Grundeinstellungen_OK)
+        Assert.False(M.TestenToolStripMenuItem.Enabled)
         Klick(M.Einheitenwahl_1_ToolStripMenuItem1)
         M.CheckBox1.Checked = True : Klick(M.bn_Einstellung)
         Klick(M.rb_Start_nein) : Klick(M.bn_LSP_Start)
@@ -43,7 +44,7 @@ Public Class SpielbrettTests
         Klick(B.bn_Aufgabe)
         Dim R = F.Rechenblatt_Einheiten
         Assert.True(R.Visible And Not B.Visible)
-        Assert.Contains(Spieler & "!", R.lb_Aufforderung.Text)
+        Assert.Contains(Spieler & "!", R.lb_Aufforderung.Text) : Assert.False(R.bn_Hilfe.Visible)
         Dim Stand = Function(n As Integer) "Gelöste Aufgaben: " & vbCr & n & " von " & Nr
         If Geloest >= 0 Then Assert.Equal(Stand(Geloest), R.lb_Geloeste_Aufgaben.Text)
         Dim Loesung = CStr(GetType(Rechenblatt_Einheiten).GetField("Loesung", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(R))
