@@ -561,14 +561,14 @@ Partial Public Class Menue_Prisma
     ''' Form1_Load. Once the counter passes 4, the picture is removed and the timer stops.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim max_paint As Image
-        max_paint = Image.FromFile(Pfad + "/Bilder/KTH_Titel_Pr_" & Bildzaehler & ".jpg")
+        Dim Titelbild As Image
+        Titelbild = Image.FromFile(Pfad + "/Bilder/KTH_Titel_Pr_" & Bildzaehler & ".jpg")
         If pb_UA.BackgroundImage IsNot Nothing Then pb_UA.BackgroundImage.Dispose()
-        pb_UA.BackgroundImage = max_paint
+        pb_UA.BackgroundImage = Titelbild
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler > 4 Then
             pb_UA.BackgroundImage = Nothing
-            max_paint.Dispose()
+            Titelbild.Dispose()
             Timer1.Enabled = False
         Else
 

@@ -212,24 +212,24 @@ Partial Public Class Rechenblatt_Prisma
 
         Dim Eingabewert As Double
         Dim Eingabe As String
-        Dim test1 As String = ""
-        Dim test2 As String = ""
+        Dim Netzbild As String = ""
+        Dim Koerperbild As String = ""
 
-        ' test1 and test2 are picture names loaded as .jpg from Pfad\Bilder in the steps below;
-        ' Image.FromFile throws if the file is missing. Unknown figures use the Prisma_R pictures.
+        ' Netzbild (the net) and Koerperbild (the solid) are pictures loaded from Pfad\Bilder below;
+        ' Image.FromFile throws if one is missing. Unknown figures use the Prisma_R pictures.
         Select Case Auswahl(Figur)        'die 5 Angaben die Konstruktionen aufrufen
             Case "Rechteck"
-                test1 = "Prisma_R_Netz"
-                test2 = "Prisma_R"
+                Netzbild = "Prisma_R_Netz"
+                Koerperbild = "Prisma_R"
             Case "Dreieck"
-                test1 = "Prisma_D_Netz"
-                test2 = "Prisma_D"
+                Netzbild = "Prisma_D_Netz"
+                Koerperbild = "Prisma_D"
             Case "Kreis"
-                test1 = "Zylinder_Netz"
-                test2 = "Zylinder"
+                Netzbild = "Zylinder_Netz"
+                Koerperbild = "Zylinder"
             Case Else
-                test1 = "Prisma_R_Netz"
-                test2 = "Prisma_R"
+                Netzbild = "Prisma_R_Netz"
+                Koerperbild = "Prisma_R"
         End Select
 
         Sprechen_abbrechen()
@@ -390,9 +390,9 @@ Partial Public Class Rechenblatt_Prisma
 
                                 Case 2
                                     ' Aufgabenart decides at which step a picture is swapped. With
-                                    ' 2, test1 appears here and test2 two steps later; with 1,
-                                    ' test1 appears one step later.
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    ' 2, Netzbild appears here and Koerperbild two steps later; with 1,
+                                    ' Netzbild appears one step later.
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(3) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung3.Visible = True                  'Loesung wird angezeigt
                                     lb_B3.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -400,7 +400,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 3
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True                  'Loesung wird angezeigt
                                     lb_B4.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -408,7 +408,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe4.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 4                              'Sound aktualisieren, aber nicht absenden (2.Zeile), da hier das richtige Einsetzen von 'wurde dran gedacht.... 5)
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Koerperbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen, Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     lb_Loesung5.Visible = True                  'Loesung wird angezeigt
                                     lb_B5.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -429,7 +429,7 @@ Partial Public Class Rechenblatt_Prisma
                             'im nachfolgenden else-Zweig werden die Durchläufe 1,2,4,5 abgehandelt
                             Select Case Nr_Durchlauf - 1
                                 Case 0
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Koerperbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(2) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angespw34rochen
                                     lb_Loesung2.Visible = True
                                     lb_B2.Visible = True
@@ -444,7 +444,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()
 
                                 Case 2
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True
                                     lb_B4.Visible = True
@@ -454,7 +454,7 @@ Partial Public Class Rechenblatt_Prisma
                                 Case 3
                                     lb_Loesung5.Visible = True
                                     lb_B5.Visible = True
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen; Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     tb_Eingabe5.Visible = True                   'Eingabefeld wird angezeigt
                                     tb_Eingabe5.Select()              'Cursor wird ins Eingabefeld gesetzt
