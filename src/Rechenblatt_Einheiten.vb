@@ -144,7 +144,6 @@ Public Class Rechenblatt_Einheiten
         Return ba
     End Function
     Public Sub Aufgaben_Stellen()
-        Dim ba As Boolean
         If Arbeitsblatt_drucken = True Then
             lb_Eingabe.Text = "'OK' oder 'Nächste Aufgabe'"
             bn_Naechste_A.Visible = True
@@ -164,9 +163,7 @@ Public Class Rechenblatt_Einheiten
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            ba = False
-                            ba = Spielende_feststellen()
-                            If ba = True Then Spiel_vorbei() : Exit Sub Else Aufgaben_Stellen() : Exit Sub
+                            If Spielende_feststellen() Then Spiel_vorbei() : Exit Sub Else Aufgaben_Stellen() : Exit Sub
                         End If
                     End While
                 End If

@@ -219,7 +219,6 @@ Public Class Rechenblatt_MDV
         Return (Abbruch)
     End Function
     Sub Aufgaben_Stellen()
-        Dim Abbruch As Boolean
         tb_Dichte.Enabled = True
         tb_Masse.Enabled = True
         tb_Volumen.Enabled = True
@@ -240,10 +239,7 @@ Public Class Rechenblatt_MDV
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Abbruch = False
-                            Abbruch = Spielende_feststellen()
-
-                            If Abbruch = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                                 Exit Sub
                             Else

@@ -202,11 +202,7 @@ Partial Public Class Rechenblatt_PK
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Dim Test As Boolean = False
-
-                            Test = Spielende_feststellen()
-
-                            If Test = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                             Else
                                 Aufgaben_Stellen()

@@ -45,9 +45,7 @@ Partial Public Class Rechenblatt_Prisma
                     Do While Spieler(S_Zaehler) = 0       'also bei Zeitüberschreitung; wie bei 'falschem' Spieler
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Dim Ende_merker As Boolean = False
-                            Ende_merker = Spielende_feststellen()
-                            If Ende_merker = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                             Else
                                 Aufgaben_Stellen()
