@@ -84,6 +84,7 @@ Partial Public Class Menue_MDV
         ' The panel is hidden only after the menu is re-enabled, so the user always ends up with a
         ' usable menu.
         Menue_aktivieren()
+        If Brettspiel = True Then TestenToolStripMenuItem.Enabled = False
         gb_Grundeinstellungen.Visible = False
 
     End Sub
@@ -623,6 +624,7 @@ Partial Public Class Menue_MDV
     ''' fewer than two players is refused with a message.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem1.Enabled = True
@@ -654,6 +656,7 @@ Partial Public Class Menue_MDV
             End If
         End If
 
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
     ''' <summary>
     ''' Each status label toggles its flag and also checks the matching radio button, so the
@@ -704,6 +707,7 @@ Partial Public Class Menue_MDV
     End Sub
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Menue_deaktivieren()
+        LW = 52
         gb_Grundeinstellungen.Visible = True
         AcceptButton = bn_Grundeinstellungen_OK
     End Sub

@@ -118,6 +118,7 @@ Partial Public Class Menue_PK
         ' Menue_aktivieren re-enables the menu items and setting labels that Menue_deaktivieren
         ' turned off when the panel opened, and it also sets LW to 13.
         Menue_aktivieren()
+        If Brettspiel = True Then TestenToolStripMenuItem.Enabled = False
         gb_Grundeinstellungen.Visible = False
         ' LW is handed to the help form as Hilfekennung, so it has to follow whichever panel is
         ' showing: 10 while picking players, 53 in the settings panel, 13 in the menu.
@@ -611,6 +612,7 @@ Partial Public Class Menue_PK
     ''' same items, flags and pictures, or the label and the panel will disagree.
     ''' </summary>
     Private Sub lb_Wuerfelspiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_Wuerfelspiel.Click
+        Dim Altbild As Image = lb_Wuerfelspiel.Image
         If Brettspiel = True Then
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem.Enabled = True
@@ -643,6 +645,7 @@ Partial Public Class Menue_PK
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
         End If
+        If Altbild IsNot Nothing AndAlso Altbild IsNot lb_Wuerfelspiel.Image Then Altbild.Dispose()
     End Sub
 
     ''' <summary>
@@ -704,6 +707,7 @@ Partial Public Class Menue_PK
     ''' </summary>
     Private Sub lb_AZahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_AZahl.Click
         Menue_deaktivieren()
+        LW = 53
         gb_Grundeinstellungen.Visible = True
         Me.AcceptButton = bn_Grundeinstellungen_OK
     End Sub

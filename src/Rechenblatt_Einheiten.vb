@@ -111,7 +111,7 @@ Public Class Rechenblatt_Einheiten
             ' statements belong to the Then branch.
             If Brettspiel = True Then Anzahl_Aufgaben = 1 : bn_Hilfe.Visible = False Else _
             Anzahl_Aufgaben = My.Forms.Menue_Einheiten.Anzahl_Aufgaben
-            lb_Zeitanzeige.Visible = False : bn_Hilfe.Visible = True
+            lb_Zeitanzeige.Visible = False : bn_Hilfe.Visible = Not Brettspiel
         End If
         For i As Short = 1 To 3
             ' Maximum points per player: in timed play 5 points times minutes times possible tasks
@@ -144,7 +144,6 @@ Public Class Rechenblatt_Einheiten
         Return ba
     End Function
     Public Sub Aufgaben_Stellen()
-        Dim ba As Boolean
         If Arbeitsblatt_drucken = True Then
             lb_Eingabe.Text = "'OK' oder 'Nächste Aufgabe'"
             bn_Naechste_A.Visible = True
@@ -156,7 +155,6 @@ Public Class Rechenblatt_Einheiten
         tb_Eingabe.Enabled = True : tb_Eingabe.Text = "" : lb_Aufforderung.Text = ""
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = My.Forms.Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If Zeitgrenze = True Then
                     ' Players whose Spieler entry is 0 have run out of time and are skipped. Once
                     ' past the last player, either the game ends or the method restarts itself.
@@ -165,12 +163,11 @@ Public Class Rechenblatt_Einheiten
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            ba = False
-                            ba = Spielende_feststellen()
-                            If ba = True Then Spiel_vorbei() : Exit Sub Else Aufgaben_Stellen() : Exit Sub
+                            If Spielende_feststellen() Then Spiel_vorbei() : Exit Sub Else Aufgaben_Stellen() : Exit Sub
                         End If
                     End While
                 End If
+                lb_Punkte.Text = My.Forms.Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If AZ_Spieler > 1 Then Spieler_deaktivieren()
                 If Spielerliste(S_Zaehler, 1) = "m" Then Anrede = "Lieber " : Anrede1 = " lieber " _
                 Else Anrede = "Liebe " : Anrede1 = " liebe "
@@ -197,13 +194,13 @@ Public Class Rechenblatt_Einheiten
                     Auffordern("Einheiten", 3100)
                     lb_Geloeste_Aufgaben.Text = _
                          "Gelöste Aufgaben: " & vbCr & geloest(S_Zaehler) & " von " & Anzahl_Aufgaben
-                    bn_Hilfe.Visible = True
+                    bn_Hilfe.Visible = Not Brettspiel
                 End If
                 tb_Eingabe.Visible = True : tb_Eingabe.Select()
             Else
                 If Brettspiel = False Then S_Zaehler = 1
                 If Arbeitsblatt_drucken = False Then A_Zaehler = A_Zaehler + 1
-                Aufgaben_Stellen()
+                Aufgaben_Stellen() : Exit Sub
             End If
         Else
             If Brettspiel = True Then Brettspiel_starten() Else _
@@ -326,6 +323,7 @@ Public Class Rechenblatt_Einheiten
         End Select
     End Sub
     Public Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
         If Wertung = "OK" Then
             ' A solved task gets its solution, a failed or selected task gets a blank line.
             ' Entries for the player rows end with ";".
@@ -721,6 +719,7 @@ Public Class Rechenblatt_Einheiten
         ' The task value is kept as text before the factor is applied. The time branch builds its
         ' own value and sets Aufgabe again.
         Aufgabe = Umrechnungszahl
+        If Bild IsNot Nothing Then pb_MassFigur.Image = Nothing : Bild.Dispose()
         Select Case Auswahl(Einheit)
             Case "Längeneinheiten"
                 Bild = Bitmap.FromFile(Pfad & "/Bilder/Laenge.jpg") : pb_MassFigur.Image = Bild
@@ -802,6 +801,7 @@ Public Class Rechenblatt_Einheiten
     End Sub
     Public Sub Werte_in_die_Druckvorlage()
         Dim ziffer As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
         ' One-digit numbers get a leading space so that " 7) " and "12) " line up on the
         ' worksheet.
         If A_Zaehler > 9 Then ziffer = (A_Zaehler) & ") " Else ziffer = (" " & A_Zaehler) & ") "
@@ -898,7 +898,7 @@ Public Class Rechenblatt_Einheiten
         ' All three statements only run when speech is on. Timer1 then swaps the animation frames
         ' every 200 ms until Soundzeit has passed.
         If Musik = True Then My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background) : _
-        StopUhr.Start() : Timer1.Enabled = True
+        StopUhr.Reset() : StopUhr.Start() : Timer1.Enabled = True
     End Sub
     Public Sub Sprechen_abbrechen()
         If Musik = True Then Timer1.Enabled = False : pb_Hinweis.Image = Bilder(9) : _

@@ -185,7 +185,7 @@ Public Class Rechenblatt_MDV
                 Anzahl_Aufgaben = Menue_MDV.Anzahl_Aufgaben  'Anz_Aufgaben Info an Form3 weitergeben
             End If
             lb_Zeitanzeige.Visible = False
-            bn_Hilfe.Visible = True
+            bn_Hilfe.Visible = Not Brettspiel
         End If
 
         For k = 1 To 3
@@ -219,7 +219,6 @@ Public Class Rechenblatt_MDV
         Return (Abbruch)
     End Function
     Sub Aufgaben_Stellen()
-        Dim Abbruch As Boolean
         tb_Dichte.Enabled = True
         tb_Masse.Enabled = True
         tb_Volumen.Enabled = True
@@ -232,9 +231,6 @@ Public Class Rechenblatt_MDV
         ' method again.
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
-
-                if AZ_Spieler > 1 then Spieler_deaktivieren()
 
                 If Zeitgrenze = True Then
                     ' With a time limit, players whose Spieler entry is 0 are skipped. Running
@@ -243,10 +239,7 @@ Public Class Rechenblatt_MDV
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Abbruch = False
-                            Abbruch = Spielende_feststellen()
-
-                            If Abbruch = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                                 Exit Sub
                             Else
@@ -256,6 +249,8 @@ Public Class Rechenblatt_MDV
                         End If
                     End While
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
+                if AZ_Spieler > 1 then Spieler_deaktivieren()
 
 
                 If Spielerliste(S_Zaehler, 1) = "m" Then
@@ -290,7 +285,7 @@ Public Class Rechenblatt_MDV
                     StopUhr.Start()
                 Else
                     ungeloest = " von " & Anzahl_Aufgaben
-                    bn_Hilfe.Visible = True
+                    bn_Hilfe.Visible = Not Brettspiel
                 End If
 
                 ' In worksheet mode the solution is shown at once, and OK means the task goes onto
@@ -323,6 +318,7 @@ Public Class Rechenblatt_MDV
                 ' hands its number on to the next one.
                 If Arbeitsblatt_drucken = False Then A_Zaehler += 1
                 Aufgaben_Stellen()
+                Exit Sub
             End If
         Else ''''''Spielende''''''''
             If Brettspiel = True Then
@@ -523,6 +519,7 @@ Public Class Rechenblatt_MDV
     Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
         Dim Zaehler1 As Integer
         Dim Antwort As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         If Wertung = "OK" Then
             Antwort = Loesung & " " & Benennung & "."
@@ -809,6 +806,7 @@ Public Class Rechenblatt_MDV
 
     Sub Werte_in_die_Druckvorlage()
         Dim Text As String = ""
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         Dim Buchstabe As Char
         ' Two leading spaces line up one-digit task numbers with two-digit ones.
@@ -975,6 +973,7 @@ Public Class Rechenblatt_MDV
             My.Computer.Audio.Play(Pfad + Pfadname, AudioPlayMode.Background) 'Schalter
             ' StopUhr is also the clock for the time limit. bn_Sprache_Click refuses to switch
             ' speech on while Zeitgrenze is set.
+            StopUhr.Reset()
             StopUhr.Start()
             Timer1.Enabled = True
         End If

@@ -141,7 +141,7 @@ Partial Public Class Rechenblatt_PK
                 Anzahl_Aufgaben = Menue_PK.Anzahl_Aufgaben
             End If
             lb_Zeitanzeige.Visible = False
-            bn_Hilfe.Visible = True
+            bn_Hilfe.Visible = Not Brettspiel
         End If
         ' Draws 0 to Ende - 1 on purpose. In sequential mode, Aufgaben_Stellen adds 1 before the
         ' first task, so the first figure is 1 to Ende. With Ende = 3 and a draw of 2, the figures
@@ -195,7 +195,6 @@ Partial Public Class Rechenblatt_PK
 
         If A_Zaehler <= Anzahl_Aufgaben Then
             If S_Zaehler <= AZ_Spieler Then
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
                 If Zeitgrenze = True Then
                     ' A player whose Spieler entry is 0 has run out of time and is skipped.
                     ' Passing the last player ends the game if nobody is left. Otherwise the
@@ -203,11 +202,7 @@ Partial Public Class Rechenblatt_PK
                     While Spieler(S_Zaehler) = 0
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Dim Test As Boolean = False
-
-                            Test = Spielende_feststellen()
-
-                            If Test = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                             Else
                                 Aufgaben_Stellen()
@@ -216,6 +211,7 @@ Partial Public Class Rechenblatt_PK
                         End If
                     End While 'Ende Spieler deaktivieren
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 If AZ_Spieler > 1 Then 'Ein anderer Spieler ist an der Reihe
                     Spieler_deaktivieren()
@@ -382,6 +378,7 @@ Partial Public Class Rechenblatt_PK
                     A_Zaehler = A_Zaehler + 1
                 End If
                 Aufgaben_Stellen()
+                Exit Sub
             End If
         Else
             ' With the board game and no time limit, Anzahl_Aufgaben is 1, so each player solves
@@ -394,8 +391,7 @@ Partial Public Class Rechenblatt_PK
             Exit Sub
         End If
 
-        ' This line is also reached after a recursive call returns, while the game-end paths exit
-        ' before it.
+        ' The recursive calls and the game-end paths exit before this line.
         bn_Loesung.Visible = True
 
     End Sub

@@ -17,6 +17,7 @@ Partial Public Class Rechenblatt_PK
         ' Wertung: OK = alle Eingaben waren korrekt
         Dim Lösung_Ausdruck(10) As String
         Dim i As Short
+        If A_Zaehler > UBound(Druck, 2) Then Exit Sub
 
         ' "OK" is tested first, so a fully correct answer is printed with its values whatever
         ' Arbeitsblatt_drucken holds.
@@ -485,6 +486,7 @@ Partial Public Class Rechenblatt_PK
 
         ' Bilder
 
+        Dim Altbild As Image = pb_GeoFigur.Image
         If (Aufgabenart = 1) Then   ' Pyramide wird senkrecht angezeigt
             Bild = Image.FromFile(Pfad + "/Bilder/Pyramide.jpg")
         Else    ' Pyramide wird als Netz angezeigt
@@ -492,6 +494,7 @@ Partial Public Class Rechenblatt_PK
         End If
 
         pb_GeoFigur.Image = Bild
+        If Altbild IsNot Nothing AndAlso Altbild IsNot Bild Then Altbild.Dispose()
 
         ' Alle drei Bilder anzeigen
         pb_Aufgabe1.Visible = True

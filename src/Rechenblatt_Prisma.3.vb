@@ -35,7 +35,6 @@ Partial Public Class Rechenblatt_Prisma
             ' mode), moves on to the next task except when printing, and calls itself again.
             If S_Zaehler <= AZ_Spieler Then         ' man kann durch Klick den Lösungsschritt,
                 'übergehen; dann wird der S_Zaehler erhöht, Bei einer weiteren Lösung durch Klick würde bei ausgehendem S_Zaehler = AZ_Spieler eine Fehlermeldung angezeigt, deshalb ist die Bedingung eingebaut, also die nächste Aufgabe, siehe else- Zweig
-                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 ' Players whose Spieler entry is 0 are skipped. Once the counter passes
                 ' AZ_Spieler, the game either ends or Aufgaben_Stellen runs again and its wrap
@@ -46,9 +45,7 @@ Partial Public Class Rechenblatt_Prisma
                     Do While Spieler(S_Zaehler) = 0       'also bei Zeitüberschreitung; wie bei 'falschem' Spieler
                         S_Zaehler = S_Zaehler + 1
                         If S_Zaehler > AZ_Spieler Then
-                            Dim Ende_merker As Boolean = False
-                            Ende_merker = Spielende_feststellen()
-                            If Ende_merker = True Then
+                            If Spielende_feststellen() Then
                                 Spiel_vorbei()
                             Else
                                 Aufgaben_Stellen()
@@ -57,6 +54,7 @@ Partial Public Class Rechenblatt_Prisma
                         End If
                     Loop
                 End If
+                lb_Punkte.Text = Form_Start.Punkte(S_Zaehler) & " Punkte"
 
                 ' With one player there is nothing to highlight.
                 If AZ_Spieler > 1 Then Spieler_deaktivieren()
@@ -187,6 +185,7 @@ Partial Public Class Rechenblatt_Prisma
                 ' In print mode bn_Loesung_Click advances A_Zaehler itself.
                 If Arbeitsblatt_drucken = False Then A_Zaehler += 1
                 Aufgaben_Stellen()
+                Exit Sub
             End If
 
         Else          '(AnzahlAufgaben erreicht)
@@ -197,7 +196,7 @@ Partial Public Class Rechenblatt_Prisma
             End If
             Exit Sub
         End If
-        ' Also reached after the recursive call above returns.
+        ' The recursive call and the game-end paths exit before this line.
         bn_Loesung.Visible = True            'in allen Faellen soll die Schaltflaeche zum Loesungen aufrufen sichtbar sein
 
     End Sub
@@ -211,24 +210,24 @@ Partial Public Class Rechenblatt_Prisma
 
         Dim Eingabewert As Double
         Dim Eingabe As String
-        Dim test1 As String = ""
-        Dim test2 As String = ""
+        Dim Netzbild As String = ""
+        Dim Koerperbild As String = ""
 
-        ' test1 and test2 are picture names loaded as .jpg from Pfad\Bilder in the steps below;
-        ' Image.FromFile throws if the file is missing. Unknown figures use the Prisma_R pictures.
+        ' Netzbild (the net) and Koerperbild (the solid) are pictures loaded from Pfad\Bilder below;
+        ' Image.FromFile throws if one is missing. Unknown figures use the Prisma_R pictures.
         Select Case Auswahl(Figur)        'die 5 Angaben die Konstruktionen aufrufen
             Case "Rechteck"
-                test1 = "Prisma_R_Netz"
-                test2 = "Prisma_R"
+                Netzbild = "Prisma_R_Netz"
+                Koerperbild = "Prisma_R"
             Case "Dreieck"
-                test1 = "Prisma_D_Netz"
-                test2 = "Prisma_D"
+                Netzbild = "Prisma_D_Netz"
+                Koerperbild = "Prisma_D"
             Case "Kreis"
-                test1 = "Zylinder_Netz"
-                test2 = "Zylinder"
+                Netzbild = "Zylinder_Netz"
+                Koerperbild = "Zylinder"
             Case Else
-                test1 = "Prisma_R_Netz"
-                test2 = "Prisma_R"
+                Netzbild = "Prisma_R_Netz"
+                Koerperbild = "Prisma_R"
         End Select
 
         Sprechen_abbrechen()
@@ -389,9 +388,9 @@ Partial Public Class Rechenblatt_Prisma
 
                                 Case 2
                                     ' Aufgabenart decides at which step a picture is swapped. With
-                                    ' 2, test1 appears here and test2 two steps later; with 1,
-                                    ' test1 appears one step later.
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    ' 2, Netzbild appears here and Koerperbild two steps later; with 1,
+                                    ' Netzbild appears one step later.
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(3) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung3.Visible = True                  'Loesung wird angezeigt
                                     lb_B3.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -399,7 +398,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 3
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True                  'Loesung wird angezeigt
                                     lb_B4.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -407,7 +406,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe4.Select()              'Cursor wird ins Eingabefeld gesetzt
 
                                 Case 4                              'Sound aktualisieren, aber nicht absenden (2.Zeile), da hier das richtige Einsetzen von 'wurde dran gedacht.... 5)
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Koerperbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen, Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     lb_Loesung5.Visible = True                  'Loesung wird angezeigt
                                     lb_B5.Visible = True                        'die entsprechenden Dateinamen werden angezeigt
@@ -428,7 +427,7 @@ Partial Public Class Rechenblatt_Prisma
                             'im nachfolgenden else-Zweig werden die Durchläufe 1,2,4,5 abgehandelt
                             Select Case Nr_Durchlauf - 1
                                 Case 0
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test2 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Koerperbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(2) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angespw34rochen
                                     lb_Loesung2.Visible = True
                                     lb_B2.Visible = True
@@ -443,7 +442,7 @@ Partial Public Class Rechenblatt_Prisma
                                     tb_Eingabe3.Select()
 
                                 Case 2
-                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 1 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(4) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesp3rochen
                                     lb_Loesung4.Visible = True
                                     lb_B4.Visible = True
@@ -453,7 +452,7 @@ Partial Public Class Rechenblatt_Prisma
                                 Case 3
                                     lb_Loesung5.Visible = True
                                     lb_B5.Visible = True
-                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & test1 & ".jpg")
+                                    If Aufgabenart = 2 Then pb_GeoFigur.Image = Image.FromFile(Pfad & "/Bilder/" & Netzbild & ".jpg")
                                     lb_Aufforderung.Text = "Richtig! Berechne bitte " & Anweisungen(5) & "," & Chr(13) & Anrede1 & Spielerliste(S_Zaehler, 0) & "!"         'Spieler wird angesprochen; Formel bezieht sich auf das Ergebnis aus Schritt 2, wenn Loesung(5)
                                     tb_Eingabe5.Visible = True                   'Eingabefeld wird angezeigt
                                     tb_Eingabe5.Select()              'Cursor wird ins Eingabefeld gesetzt
