@@ -598,9 +598,8 @@ Partial Public Class Menue_PK
         ' Form1_Load. On the tick that loads picture 4 the counter reaches 5, and the picture box
         ' is cleared and the timer stopped.
         Dim Bild As Drawing.Image = Image.FromFile(Pfad & "/Bilder/KTH_Titel_Pyr_" & Bildzaehler & ".jpg")
-        Dim Altbild As Drawing.Image = pb_UA.BackgroundImage
+        If pb_UA.BackgroundImage IsNot Nothing Then pb_UA.BackgroundImage.Dispose()
         pb_UA.BackgroundImage = Bild
-        If Altbild IsNot Nothing Then Altbild.Dispose()
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler > 4 Then
             pb_UA.BackgroundImage = Nothing

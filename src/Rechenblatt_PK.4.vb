@@ -486,7 +486,7 @@ Partial Public Class Rechenblatt_PK
 
         ' Bilder
 
-        Dim Altbild As Image = pb_GeoFigur.Image
+        If Bild IsNot Nothing Then pb_GeoFigur.Image = Nothing : Bild.Dispose()
         If (Aufgabenart = 1) Then   ' Pyramide wird senkrecht angezeigt
             Bild = Image.FromFile(Pfad + "/Bilder/Pyramide.jpg")
         Else    ' Pyramide wird als Netz angezeigt
@@ -494,7 +494,6 @@ Partial Public Class Rechenblatt_PK
         End If
 
         pb_GeoFigur.Image = Bild
-        If Altbild IsNot Nothing AndAlso Altbild IsNot Bild Then Altbild.Dispose()
 
         ' Alle drei Bilder anzeigen
         pb_Aufgabe1.Visible = True

@@ -282,7 +282,7 @@ Partial Public Class Rechenblatt_Prisma
                 lb_B5.Text = "cm²"
         End Select
 
-        Dim Altbild As Image = Bild
+        If Bild IsNot Nothing Then pb_GeoFigur.Image = Nothing : Bild.Dispose()
         If Aufgabenart = 1 Then
             ' Image.FromFile throws FileNotFoundException if the picture is not found under Pfad,
             ' and the task labels are already filled by the time this runs.
@@ -292,7 +292,6 @@ Partial Public Class Rechenblatt_Prisma
         End If
 
         pb_GeoFigur.Image = Bild 'Bild anzeigen...
-        If Altbild IsNot Nothing AndAlso Altbild IsNot Bild Then Altbild.Dispose()
         lb_Aufgabe.Visible = True
 
         ' This runs last, so the task text, the answer labels and the picture for this task are

@@ -371,10 +371,7 @@ Partial Public Class Rechenblatt_Prisma
 
         ' Aufgabenart 1 shows the prism and 2 shows its net. Both files must exist in the Bilder
         ' folder under Pfad, or Image.FromFile throws.
-        If Bild IsNot Nothing Then
-            pb_GeoFigur.Image = Nothing
-            Bild.Dispose()
-        End If
+        If Bild IsNot Nothing Then pb_GeoFigur.Image = Nothing : Bild.Dispose()
         If Aufgabenart = 1 Then
             ' Image.FromFile returns an Image, and it is narrowed to Bitmap here.
             Bild = Image.FromFile(Pfad & "/Bilder" & "/Prisma_D.jpg")
