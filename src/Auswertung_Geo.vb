@@ -939,11 +939,11 @@ Public Class Auswertung_Geo
         End If
 
 
+        ' WriteAllText replaces a file already at P; the lines after it are appended.
         If Arbeitsblatt_drucken Then
-            ' Only the worksheet path starts with WriteAllText, which replaces an existing file.
-            ' Otherwise every line goes through AppendAllText and is added to any file already at
-            ' P.
             IO.File.WriteAllText(P, Drucktitel & vbCrLf & vbCrLf)
+        Else
+            IO.File.WriteAllText(P, "")
         End If
         'Beginnt hier wieder wie bei üblichen Ausdruck:
         'In Druck() steht der auszudruckende Text. Bei statischen, also nicht spielbaren Übungsarten immer Druck(Spielernummer, Vorlagennummer).
@@ -982,6 +982,8 @@ Public Class Auswertung_Geo
 
         If Arbeitsblatt_drucken Then
             IO.File.WriteAllText(P, Drucktitel & vbCrLf & vbCrLf)
+        Else
+            IO.File.WriteAllText(P, "")
         End If
         'Beginnt hier wieder wie bei üblichen Ausdruck:
         'In Druck() steht der auszudruckende Text. Bei statischen, also nicht spielbaren Übungsarten immer Druck(Spielernummer, Vorlagennummer).

@@ -130,6 +130,14 @@ Public Class AuswertungTests
                     Assert.Equal(Text_Auswertung(4), A.lb_Note.Text)
                     Assert.False({A.gb_Titel_Arbeitsblatt, A.gb_fertig, A.pb_Lob, A.pb_Lob_bn, A.lb_OK, A.bn_Neues_Spiel}.Any(Function(c) c.Visible))
 
+                    ' Saving over an existing file replaces what it held.
+                    Dim Pfad = IO.Path.GetTempFileName()
+                    IO.File.WriteAllText(Pfad, "alt")
+                    A.Datei_sichern(Pfad)
+                    Assert.StartsWith("Liebe Anna,", IO.File.ReadAllText(Pfad))
+                    IO.File.Delete(Pfad)
+                    Klick(A.bn_fertig)
+
                     Klick(A.bn_Weiter)
                     Assert.StartsWith("Lieber Ben," & vbCr & vbCr & "im Bereich Geometrie/Grundlagen, " & Bereich & ", hast du von 10 Aufgaben 10 Aufgaben ", A.lb_Auswertung.Text)
                     Assert.Equal(Text_Auswertung(2), A.lb_Note.Text)
